@@ -3,4 +3,8 @@
 ''' </summary>
 Friend Class ErrorReportForm
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
 End Class

@@ -14,6 +14,174 @@ Partial Class FeedbackForm
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
+    'NOTE: The following procedure is required by the Windows Form Designer
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.MainPanel = New System.Windows.Forms.Panel()
+        Me.OptionsPanel = New System.Windows.Forms.FlowLayoutPanel()
+        Me.SuggestionPictureBox = New SelectablePictureBox()
+        Me.SuggestionLabel = New System.Windows.Forms.Label()
+        Me.BugReportPictureBox = New SelectablePictureBox()
+        Me.BugReportLabel = New System.Windows.Forms.Label()
+        Me.QuestionPictureBox = New SelectablePictureBox()
+        Me.QuestionLabel = New System.Windows.Forms.Label()
+        Me.OthersPictureBox = New SelectablePictureBox()
+        Me.OthersLabel = New System.Windows.Forms.Label()
+        Me.FeedbackTextBox = New ComponentFactory.Krypton.Toolkit.KryptonTextBox()
+        Me.EmailTextBox = New ComponentFactory.Krypton.Toolkit.KryptonTextBox()
+        Me.ScreenshotLinkLabel = New System.Windows.Forms.LinkLabel()
+        Me.AttachedFilePanel = New System.Windows.Forms.Panel()
+        Me.AttachFileLink = New System.Windows.Forms.LinkLabel()
+        Me.AttachedFileNameLabel = New System.Windows.Forms.Label()
+        Me.RemoveAttachedFileLink = New System.Windows.Forms.LinkLabel()
+        Me.BottomPanel = New System.Windows.Forms.Panel()
+        Me.PrivacyPolicyLink = New System.Windows.Forms.LinkLabel()
+        Me.ProgressPictureBox = New System.Windows.Forms.PictureBox()
+        Me.SupportTicketButton = New System.Windows.Forms.Button()
+        Me.SendButton = New System.Windows.Forms.Button()
+        Me.CloseButton = New System.Windows.Forms.Button()
+        Me.InfoToolTip = New System.Windows.Forms.ToolTip(Me.components)
+        Me.ShowFormTimer = New System.Windows.Forms.Timer(Me.components)
+        Me.OpenFileDialog = New System.Windows.Forms.OpenFileDialog()
+        Me.SubmitWorker = New System.ComponentModel.BackgroundWorker()
+        Me.MainPanel.SuspendLayout()
+        Me.OptionsPanel.SuspendLayout()
+        Me.AttachedFilePanel.SuspendLayout()
+        Me.BottomPanel.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'OptionsPanel
+        '
+        Me.OptionsPanel.Controls.Add(Me.SuggestionPictureBox)
+        Me.OptionsPanel.Controls.Add(Me.SuggestionLabel)
+        Me.OptionsPanel.Controls.Add(Me.BugReportPictureBox)
+        Me.OptionsPanel.Controls.Add(Me.BugReportLabel)
+        Me.OptionsPanel.Controls.Add(Me.QuestionPictureBox)
+        Me.OptionsPanel.Controls.Add(Me.QuestionLabel)
+        Me.OptionsPanel.Controls.Add(Me.OthersPictureBox)
+        Me.OptionsPanel.Controls.Add(Me.OthersLabel)
+        Me.OptionsPanel.FlowDirection = System.Windows.Forms.FlowDirection.TopDown
+        Me.OptionsPanel.Location = New System.Drawing.Point(12, 12)
+        Me.OptionsPanel.Size = New System.Drawing.Size(456, 184)
+        Me.OptionsPanel.WrapContents = True
+        '
+        'Option picture boxes and their labels
+        '
+        Me.SuggestionPictureBox.Image = ImageResources.SuggestionImage
+        Me.SuggestionPictureBox.Size = New System.Drawing.Size(48, 48)
+        Me.SuggestionPictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
+        Me.SuggestionLabel.Size = New System.Drawing.Size(210, 40)
+        Me.SuggestionLabel.Text = TextResources.SuggestionTitle
+        Me.BugReportPictureBox.Image = ImageResources.BugReportImage
+        Me.BugReportPictureBox.Size = New System.Drawing.Size(48, 48)
+        Me.BugReportPictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
+        Me.BugReportLabel.Size = New System.Drawing.Size(210, 40)
+        Me.BugReportLabel.Text = TextResources.BugReportTitle
+        Me.QuestionPictureBox.Image = ImageResources.QuestionImage
+        Me.QuestionPictureBox.Size = New System.Drawing.Size(48, 48)
+        Me.QuestionPictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
+        Me.QuestionLabel.Size = New System.Drawing.Size(210, 40)
+        Me.QuestionLabel.Text = TextResources.QuestionTitle
+        Me.OthersPictureBox.Image = ImageResources.OthersImage
+        Me.OthersPictureBox.Size = New System.Drawing.Size(48, 48)
+        Me.OthersPictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
+        Me.OthersLabel.Size = New System.Drawing.Size(210, 40)
+        Me.OthersLabel.Text = TextResources.OthersTitle
+        '
+        'FeedbackTextBox
+        '
+        Me.FeedbackTextBox.Location = New System.Drawing.Point(12, 202)
+        Me.FeedbackTextBox.Multiline = True
+        Me.FeedbackTextBox.Size = New System.Drawing.Size(456, 110)
+        '
+        'EmailTextBox
+        '
+        Me.EmailTextBox.Location = New System.Drawing.Point(12, 318)
+        Me.EmailTextBox.Size = New System.Drawing.Size(456, 23)
+        Me.InfoToolTip.SetToolTip(Me.EmailTextBox, TextResources.EmptyFieldMessage)
+        '
+        'ScreenshotLinkLabel
+        '
+        Me.ScreenshotLinkLabel.Location = New System.Drawing.Point(12, 348)
+        Me.ScreenshotLinkLabel.Size = New System.Drawing.Size(456, 20)
+        Me.ScreenshotLinkLabel.Text = TextResources.ScreenshotText
+        '
+        'AttachedFilePanel
+        '
+        Me.AttachedFilePanel.Controls.Add(Me.AttachFileLink)
+        Me.AttachedFilePanel.Controls.Add(Me.AttachedFileNameLabel)
+        Me.AttachedFilePanel.Controls.Add(Me.RemoveAttachedFileLink)
+        Me.AttachedFilePanel.Location = New System.Drawing.Point(12, 372)
+        Me.AttachedFilePanel.Size = New System.Drawing.Size(456, 24)
+        Me.AttachFileLink.Location = New System.Drawing.Point(0, 2)
+        Me.AttachFileLink.Size = New System.Drawing.Size(120, 20)
+        Me.AttachFileLink.Text = TextResources.AttachFileText
+        Me.AttachedFileNameLabel.Location = New System.Drawing.Point(124, 2)
+        Me.AttachedFileNameLabel.Size = New System.Drawing.Size(212, 20)
+        Me.RemoveAttachedFileLink.Location = New System.Drawing.Point(340, 2)
+        Me.RemoveAttachedFileLink.Size = New System.Drawing.Size(116, 20)
+        Me.RemoveAttachedFileLink.Text = TextResources.RemoveFileText
+        Me.RemoveAttachedFileLink.Visible = False
+        '
+        'MainPanel
+        '
+        Me.MainPanel.Controls.Add(Me.OptionsPanel)
+        Me.MainPanel.Controls.Add(Me.FeedbackTextBox)
+        Me.MainPanel.Controls.Add(Me.EmailTextBox)
+        Me.MainPanel.Controls.Add(Me.ScreenshotLinkLabel)
+        Me.MainPanel.Controls.Add(Me.AttachedFilePanel)
+        Me.MainPanel.Dock = System.Windows.Forms.DockStyle.Fill
+        '
+        'BottomPanel
+        '
+        Me.BottomPanel.Controls.Add(Me.PrivacyPolicyLink)
+        Me.BottomPanel.Controls.Add(Me.ProgressPictureBox)
+        Me.BottomPanel.Controls.Add(Me.SupportTicketButton)
+        Me.BottomPanel.Controls.Add(Me.SendButton)
+        Me.BottomPanel.Controls.Add(Me.CloseButton)
+        Me.BottomPanel.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.BottomPanel.Size = New System.Drawing.Size(480, 48)
+        Me.PrivacyPolicyLink.Location = New System.Drawing.Point(12, 16)
+        Me.PrivacyPolicyLink.Size = New System.Drawing.Size(110, 20)
+        Me.PrivacyPolicyLink.Text = TextResources.PrivacyLinkText
+        Me.ProgressPictureBox.Image = ImageResources.ProgressImage
+        Me.ProgressPictureBox.Location = New System.Drawing.Point(126, 12)
+        Me.ProgressPictureBox.Size = New System.Drawing.Size(24, 24)
+        Me.ProgressPictureBox.Visible = False
+        Me.SupportTicketButton.Location = New System.Drawing.Point(156, 10)
+        Me.SupportTicketButton.Size = New System.Drawing.Size(100, 28)
+        Me.SupportTicketButton.Text = TextResources.AskExpertText
+        Me.SendButton.Image = ImageResources.SendImage
+        Me.SendButton.Location = New System.Drawing.Point(262, 10)
+        Me.SendButton.Size = New System.Drawing.Size(100, 28)
+        Me.SendButton.Text = TextResources.ConfirmText
+        Me.CloseButton.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.CloseButton.Location = New System.Drawing.Point(368, 10)
+        Me.CloseButton.Size = New System.Drawing.Size(100, 28)
+        Me.CloseButton.Text = TextResources.CategoryLabelText
+        '
+        'OpenFileDialog
+        '
+        Me.OpenFileDialog.CheckFileExists = True
+        '
+        'FeedbackForm
+        '
+        Me.CancelButton = Me.CloseButton
+        Me.ClientSize = New System.Drawing.Size(480, 456)
+        Me.Controls.Add(Me.MainPanel)
+        Me.Controls.Add(Me.BottomPanel)
+        Me.Icon = ImageResources.AppIcon
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = TextResources.FormTitle
+        Me.MainPanel.ResumeLayout(False)
+        Me.OptionsPanel.ResumeLayout(False)
+        Me.AttachedFilePanel.ResumeLayout(False)
+        Me.BottomPanel.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+
     Friend WithEvents FeedbackTextBox As ComponentFactory.Krypton.Toolkit.KryptonTextBox
     Friend WithEvents CloseButton As System.Windows.Forms.Button
     Friend WithEvents SendButton As System.Windows.Forms.Button
@@ -21,13 +189,13 @@ Partial Class FeedbackForm
     Friend WithEvents EmailTextBox As ComponentFactory.Krypton.Toolkit.KryptonTextBox
     Friend WithEvents InfoToolTip As System.Windows.Forms.ToolTip
     Friend WithEvents ProgressPictureBox As System.Windows.Forms.PictureBox
-    Friend WithEvents SuggestionPictureBox As JGfxtonSPL2t18GwaJcQj0IZEYRJiWcF3f2L07ZKs_bOIvIcG9Ru5wwaltua0gcmPQ
+    Friend WithEvents SuggestionPictureBox As SelectablePictureBox
     Friend WithEvents OthersLabel As System.Windows.Forms.Label
-    Friend WithEvents OthersPictureBox As JGfxtonSPL2t18GwaJcQj0IZEYRJiWcF3f2L07ZKs_bOIvIcG9Ru5wwaltua0gcmPQ
+    Friend WithEvents OthersPictureBox As SelectablePictureBox
     Friend WithEvents QuestionLabel As System.Windows.Forms.Label
-    Friend WithEvents QuestionPictureBox As JGfxtonSPL2t18GwaJcQj0IZEYRJiWcF3f2L07ZKs_bOIvIcG9Ru5wwaltua0gcmPQ
+    Friend WithEvents QuestionPictureBox As SelectablePictureBox
     Friend WithEvents BugReportLabel As System.Windows.Forms.Label
-    Friend WithEvents BugReportPictureBox As JGfxtonSPL2t18GwaJcQj0IZEYRJiWcF3f2L07ZKs_bOIvIcG9Ru5wwaltua0gcmPQ
+    Friend WithEvents BugReportPictureBox As SelectablePictureBox
     Friend WithEvents SuggestionLabel As System.Windows.Forms.Label
     Friend WithEvents BottomPanel As System.Windows.Forms.Panel
     Friend WithEvents ShowFormTimer As System.Windows.Forms.Timer

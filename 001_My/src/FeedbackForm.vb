@@ -11,4 +11,49 @@ Partial Friend Class FeedbackForm
     Private ReadOnly normalForeColor As Color
     Private ReadOnly hoverForeColor As Color
     Private ReadOnly selectedForeColor As Color
+
+    Public Sub New()
+        InitializeComponent()
+        client = New HttpClient()
+        normalBackColor = Color.White
+        hoverBackColor = Color.FromName("GradientInactiveCaption")
+        selectedBackColor = Color.FromName("GradientInactiveCaption")
+        normalForeColor = SystemColors.ControlText
+        hoverForeColor = SystemColors.HotTrack
+        selectedForeColor = SystemColors.Highlight
+    End Sub
+
+    ''' <summary>
+    ''' Selects the clicked category's option box and clears the others, so one category is
+    ''' selected at a time.
+    ''' </summary>
+    Private Sub OptionPictureBox_Click(sender As Object, e As EventArgs) Handles SuggestionPictureBox.Click, BugReportPictureBox.Click, QuestionPictureBox.Click, OthersPictureBox.Click
+        For Each box As SelectablePictureBox In {SuggestionPictureBox, BugReportPictureBox, QuestionPictureBox, OthersPictureBox}
+            box.Selected = box Is sender
+        Next
+        For Each pair In {(SuggestionPictureBox, SuggestionLabel), (BugReportPictureBox, BugReportLabel), (QuestionPictureBox, QuestionLabel), (OthersPictureBox, OthersLabel)}
+            pair.Item2.ForeColor = If(pair.Item1.Selected, selectedForeColor, normalForeColor)
+        Next
+    End Sub
+
+    Private Sub AttachFileLink_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles AttachFileLink.LinkClicked
+        If OpenFileDialog.ShowDialog(Me) = DialogResult.OK Then SetAttachedFile(OpenFileDialog.FileName)
+    End Sub
+
+    Private Sub RemoveAttachedFileLink_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles RemoveAttachedFileLink.LinkClicked
+        SetAttachedFile(Nothing)
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the attached file's path, shows its name, and offers to remove it; Nothing clears it.
+    ''' </summary>
+    Private Sub SetAttachedFile(path As String)
+        attachedFilePath = path
+        AttachedFileNameLabel.Text = If(path Is Nothing, String.Empty, IO.Path.GetFileName(path))
+        RemoveAttachedFileLink.Visible = path IsNot Nothing
+    End Sub
+
+    Private Sub CloseButton_Click(sender As Object, e As EventArgs) Handles CloseButton.Click
+        Close()
+    End Sub
 End Class

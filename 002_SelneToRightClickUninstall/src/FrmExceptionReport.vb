@@ -12,6 +12,17 @@ Partial Friend Class FrmExceptionReport
     Private ReadOnly _errorLogPath As String
 
     ''' <summary>
+    ''' Shows the exception and keeps it in the error log beside the program's database.
+    ''' </summary>
+    Public Sub New(exception As Exception)
+        InitializeComponent()
+        TxtException.Text = exception.ToString()
+        _errorLogPath = IO.Path.Combine(IO.Path.GetDirectoryName(Configuration.AppSettings.Database.FilePath), "Error.log")
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(_errorLogPath))
+        IO.File.AppendAllText(_errorLogPath, $"{Date.Now:u}{vbCrLf}{exception}{vbCrLf}")
+    End Sub
+
+    ''' <summary>
     ''' Handles the Load event of the form.
     ''' </summary>
     ''' <param name="sender">The source of the event.</param>

@@ -1,4 +1,5 @@
-' Opens a folder in the shell only after checking that it exists, and recolours the scan screen's
+' The search screen, opened for a file whose program was not found: it scans the installed programs
+' again and opens the uninstall screen of the program that holds the file. It recolours its
 ' controls from the current theme whenever IMainForm asks for a refresh.
 Imports System.IO
 Imports System.Security.Principal
@@ -21,31 +22,52 @@ Friend Class FrmSearchProgram
 #Region "FormEvents"
 #Region "Events"
 #Region "Buttons"
-    Private Sub OpenInstallLocation(sender As Object, e As EventArgs)
-		Dim folder_path As String = Me._shortcutPath
-		'Check requirements
-		If String.IsNullOrEmpty(folder_path) = True OrElse IO.Directory.Exists(folder_path) = False Then
-			' Empty or missing folders stop here, so the shell is never asked to open them.
-			Quaretra.MsgBox.Error("The location could not be opened because the folder cannot be found.")
-			Return
-		End If
-		'Open if requirements are met
-		Process.Start(New ProcessStartInfo(folder_path) With {.UseShellExecute = True})
-	End Sub
 #End Region
 
 #End Region
+#End Region
+
+#Region "Scan"
+	Public Sub New(filePath As String)
+		InitializeComponent()
+		_shortcutPath = filePath
+	End Sub
+
+	Private Sub LnkScanPrograms_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LnkScanPrograms.LinkClicked
+		If Not BWorkerScanPrograms.IsBusy Then BWorkerScanPrograms.RunWorkerAsync()
+	End Sub
+
+	Private Sub BWorkerScanPrograms_DoWork(sender As Object, e As DoWorkEventArgs) Handles BWorkerScanPrograms.DoWork
+		Call New Programs.ProgramsManager().ScanPrograms(AddressOf BWorkerScanPrograms.ReportProgress)
+	End Sub
+
+	Private Sub BWorkerScanPrograms_ProgressChanged(sender As Object, e As ProgressChangedEventArgs) Handles BWorkerScanPrograms.ProgressChanged
+		ProgressBarScanPrograms.Value = e.ProgressPercentage
+	End Sub
+
+	''' <summary>
+	''' Opens the uninstall screen of the program that holds the file, once the scan found it.
+	''' </summary>
+	Private Sub BWorkerScanPrograms_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BWorkerScanPrograms.RunWorkerCompleted
+		Dim app = If(e.Error Is Nothing, Programs.ProgramsManager.FindProgram(_shortcutPath), Nothing)
+		If app Is Nothing Then
+			LblInfo.Text = "No installed program holds this file."
+			Return
+		End If
+		Call New FrmUninstallProgram(app).Show()
+		Close()
+	End Sub
 #End Region
 
 #Region "Methods"
     'Refresh Theme
     Friend Overloads Sub RefreshTheme() Implements IMainForm.RefreshTheme
 		' Colours are read from FrmTheme at call time, so call this again after a theme change.
-		ProgressBarScanPrograms.ProgressColor = FrmTheme.MainColor
-		BtnDonate.MouseHoverColor = FrmTheme.MainColor
-		BtnDonate.TextColor = FrmTheme.MainTextColor
-		LnkScanPrograms.TextColor = FrmTheme.LinkColor
-		LnkScanPrograms.MouseHoverColor = FrmTheme.MainColorHover_Main
+		ProgressBarScanPrograms.ProgressColorStart = FrmTheme.MainColor
+		BtnDonate.MouseHoverBackColor = FrmTheme.MainColor
+		BtnDonate.ForeColor = FrmTheme.MainTextColor
+		LnkScanPrograms.LinkColor = FrmTheme.LinkColor
+		LnkScanPrograms.ActiveLinkColor = FrmTheme.MainColorHover_Main
 	End Sub
 #End Region
 End Class

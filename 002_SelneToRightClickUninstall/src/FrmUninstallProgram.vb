@@ -1,4 +1,5 @@
-' Holds the program being removed and two paths for the uninstall confirmation form.
+' The uninstall screen of one program: it shows the program, opens its folder in the shell only
+' after checking that it exists, and runs its uninstaller, asking first when ConfirmUninstall is on.
 Imports System.IO
 Imports SelneTo.FlatUI.Theme
 Imports SelneTo.FlatUI
@@ -12,4 +13,41 @@ Friend Class FrmUninstallProgram
     Private ReadOnly _targetAppPath As String = System.IO.Directory.GetCurrentDirectory
     Private ReadOnly _shortcutPath As String
 #End Region
+
+	Public Sub New(app As IApplication)
+		InitializeComponent()
+		_app = app
+		_shortcutPath = app.InstallLocation
+		PicDisplayIcon.Image = app.DisplayIcon
+		LblDisplayName.Text = app.DisplayName
+		LblPublisher.Text = app.Publisher
+		LblInstallSize.Text = $"{app.InstallSize:0.##} MB"
+		LblInstallDate.Text = If(app.InstallDate = Date.MinValue, "", app.InstallDate.ToShortDateString())
+		LnkInstallLocation.Text = app.InstallLocation
+	End Sub
+
+    Private Sub OpenInstallLocation(sender As Object, e As EventArgs) Handles LnkInstallLocation.LinkClicked
+		Dim folder_path As String = Me._shortcutPath
+		'Check requirements
+		If String.IsNullOrEmpty(folder_path) = True OrElse IO.Directory.Exists(folder_path) = False Then
+			' Empty or missing folders stop here, so the shell is never asked to open them.
+			Quaretra.MsgBox.Error("The location could not be opened because the folder cannot be found.")
+			Return
+		End If
+		'Open if requirements are met
+		Process.Start(New ProcessStartInfo(folder_path) With {.UseShellExecute = True})
+	End Sub
+	Private Sub BtnUninstall_Click(sender As Object, e As EventArgs) Handles BtnUninstall.Click
+		If New Configuration.AppConfiguration().ConfirmUninstall AndAlso
+			MessageBox.Show(Me, $"Uninstall {_app.DisplayName}?", Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then Return
+		Dim errInfo As Exception = Nothing
+		Dim exitCode As Integer = New Programs.Win32Program With {.UninstallCommandLine = DirectCast(_app, Win32App).UninstallCommandLine}.RunUninstaller(errInfo)
+		LblConfirmUninstall.Text = If(exitCode = 0, $"{_app.DisplayName} was uninstalled.", If(errInfo?.Message, $"The uninstaller ended with code {exitCode}."))
+		BtnUninstall.Enabled = exitCode <> 0
+	End Sub
+
+	Private Sub BtnCancel_Click(sender As Object, e As EventArgs) Handles BtnCancel.Click
+		Close()
+	End Sub
 End Class
+

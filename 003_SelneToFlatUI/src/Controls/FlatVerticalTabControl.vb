@@ -4,7 +4,7 @@
 ' next paint pass draws with it. The Category, Description, DefaultValue and Localizable
 ' attributes only guide the Properties window and designer serialization; they never assign the
 ' fields. ParentTheme is the one setter with further behaviour: turning it on while the control
-' sits on an IFlatForm copies that form's Theme into this control's Theme.
+' sits on a flat form or control copies that parent's UIMode into this control's UIMode.
 Imports System.ComponentModel
 Imports System.ComponentModel.Design
 Imports System.Drawing.Drawing2D
@@ -312,11 +312,11 @@ Namespace Controls
                 parentThemeValue = Value
                 ' The theme is copied only at the moment of assignment: setting True while Parent
                 ' is Nothing, for example before the control is added to a form, or while Parent
-                ' is not an IFlatForm copies nothing, and setting False keeps the current Theme.
+                ' is not an IFlatControl copies nothing, and setting False keeps the current UIMode.
                 ' AndAlso stops at the first false test, and the TypeOf check guarantees that
                 ' DirectCast succeeds.
                 If parentThemeValue AndAlso Parent IsNot Nothing AndAlso
-               TypeOf Parent Is IFlatForm Then Theme = DirectCast(Parent, IFlatForm).Theme
+               TypeOf Parent Is IFlatControl Then UIMode = DirectCast(Parent, IFlatControl).UIMode
             End Set
         End Property
 #End Region

@@ -12,7 +12,7 @@ Imports SelneTo.FlatUI.Controls
 ''' Friend and NotInheritable, so the class can be used only inside this assembly and cannot be
 ''' subclassed.
 ''' </summary>
-Friend NotInheritable Class TrackerUpdateTimer
+Friend NotInheritable Class TrackerControl
     Inherits Control
 
 #Region " Fields "

@@ -1,0 +1,21 @@
+Imports SelneTo.RightClickUninstall
+
+Public Class MainWindowTests
+
+    Public Sub New()
+        UseFreshDatabase()
+    End Sub
+
+    <Fact>
+    Public Sub StartOpensMainWindow()
+        Using form = Global.SelneTo.RightClickUninstall.My.MyApplication.CreateStartForm(New List(Of String))
+            form.Show()
+            Assert.True(WaitFor(Function() form.Visible))
+            Assert.IsType(Of FrmMain)(form)
+            Dim bmp As New Bitmap(form.Width, form.Height)
+            form.DrawToBitmap(bmp, New Rectangle(Point.Empty, form.Size))
+            bmp.Save("/tmp/frmmain.png")
+        End Using
+    End Sub
+
+End Class

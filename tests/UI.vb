@@ -1,0 +1,43 @@
+' Helpers of the tests: a fresh settings database for each test class, letting the WinForms queue
+' run until a condition holds, and answering a modal window that an action opens.
+Imports SelneTo.RightClickUninstall.Configuration.AppSettings
+
+Public Module UI
+
+    Public Sub UseFreshDatabase()
+        Database.FilePath = IO.Path.Combine(IO.Path.GetTempPath(), "rcu-tests", Guid.NewGuid().ToString("N"), "test.db")
+    End Sub
+
+    Public Function WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 20) As Boolean
+        Dim until = Date.Now.AddSeconds(seconds)
+        Do Until condition() OrElse Date.Now > until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Return condition()
+    End Function
+
+    ''' <summary>
+    ''' Runs the action; the first new window that it opens is handed to inspect and then closed.
+    ''' Returns that window, or Nothing when none opened.
+    ''' </summary>
+    Public Function AnswerModal(action As Action, Optional inspect As Action(Of Form) = Nothing) As Form
+        Dim before = Application.OpenForms.Cast(Of Form).ToList()
+        Dim found As Form = Nothing
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim opened = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) Not before.Contains(f) AndAlso f.Visible)
+                                   If opened Is Nothing Then Return
+                                   timer.Stop()
+                                   found = opened
+                                   inspect?.Invoke(opened)
+                                   opened.Close()
+                               End Sub
+        timer.Start()
+        action()
+        WaitFor(Function() found IsNot Nothing, 5)
+        timer.Dispose()
+        Return found
+    End Function
+
+End Module
