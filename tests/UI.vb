@@ -41,3 +41,19 @@ Public Module UI
     End Function
 
 End Module
+
+Public Module Input
+
+    ''' <summary>
+    ''' Calls a control's protected On... method, as a click or a link click of the user does.
+    ''' </summary>
+    Public Sub Raise(control As Control, method As String, Optional args As EventArgs = Nothing)
+        Dim info = control.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public)
+        info.Invoke(control, {If(args, EventArgs.Empty)})
+    End Sub
+
+    Public Sub ClickLink(link As LinkLabel)
+        Raise(link, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(link.Links(0)))
+    End Sub
+
+End Module

@@ -1,0 +1,71 @@
+Imports SelneTo.RightClickUninstall
+
+Public Class SharedFormsTests
+
+    Public Sub New()
+        UseFreshDatabase()
+    End Sub
+
+    <Fact>
+    Public Sub FeedbackMenuItemOpensFeedbackFormWithItsOptions()
+        Using main = DirectCast(Global.SelneTo.RightClickUninstall.My.MyApplication.CreateStartForm(New List(Of String)), FrmMain)
+            main.Show()
+            Dim feedback = AnswerModal(Sub() main.MnuItmFeedback.PerformClick(), Sub(f)
+                Dim form = Assert.IsType(Of FeedbackForm)(f)
+                Assert.NotNull(form.SuggestionPictureBox.Image)
+                Assert.NotNull(form.BugReportPictureBox.Image)
+                Assert.Equal(TextResources.SuggestionTitle, form.SuggestionLabel.Text)
+            End Sub)
+            Assert.NotNull(feedback)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FeedbackOptionsSelectOneCategoryAtATime()
+        Using form As New FeedbackForm
+            form.Show()
+            Raise(form.SuggestionPictureBox, "OnClick")
+            Raise(form.QuestionPictureBox, "OnClick")
+            Assert.True(form.QuestionPictureBox.Selected)
+            Assert.False(form.SuggestionPictureBox.Selected)
+            Assert.False(form.BugReportPictureBox.Selected)
+            Assert.False(form.OthersPictureBox.Selected)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FeedbackAttachesAndRemovesAFile()
+        Using form As New FeedbackForm
+            form.Show()
+            Dim file = IO.Path.GetTempFileName()
+            AnswerModal(Sub() ClickLink(form.AttachFileLink), Sub(dialog)
+                Dim nameLabel = dialog.Controls.OfType(Of Label)().First(Function(l) l.Text = "File name:")
+                dialog.Controls.OfType(Of ComboBox)().First(Function(c) Math.Abs(c.Top - nameLabel.Top) < 10).Text = file
+                dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+            End Sub)
+            Assert.Equal(IO.Path.GetFileName(file), form.AttachedFileNameLabel.Text)
+            Assert.True(form.RemoveAttachedFileLink.Visible)
+            ClickLink(form.RemoveAttachedFileLink)
+            Assert.Equal("", form.AttachedFileNameLabel.Text)
+            Assert.False(form.RemoveAttachedFileLink.Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CloseButtonClosesFeedbackForm()
+        Dim form As New FeedbackForm
+        form.Show()
+        form.CloseButton.PerformClick()
+        Assert.True(form.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub ErrorReportFormOpens()
+        Using form As New ErrorReportForm
+            form.Show()
+            Assert.True(form.Visible)
+            Assert.NotEmpty(form.Controls)
+        End Using
+    End Sub
+
+End Class
