@@ -12,9 +12,6 @@ Public Class MainWindowTests
             form.Show()
             Assert.True(WaitFor(Function() form.Visible))
             Assert.IsType(Of FrmMain)(form)
-            Dim bmp As New Bitmap(form.Width, form.Height)
-            form.DrawToBitmap(bmp, New Rectangle(Point.Empty, form.Size))
-            bmp.Save("/tmp/frmmain.png")
         End Using
     End Sub
 

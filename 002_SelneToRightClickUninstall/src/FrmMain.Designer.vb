@@ -92,6 +92,7 @@ Partial Class FrmMain
         '
         'MnuItmAccentColorSystem
         '
+        Me.MnuItmAccentColorSystem.Name = "MnuItmAccentColorSystem"
         Me.MnuItmAccentColorSystem.Text = "Use system setting"
         '
         'MnuAccentColorSprtr1
@@ -99,98 +100,122 @@ Partial Class FrmMain
         '
         'MnuItmAccentColorOrangeRed
         '
+        Me.MnuItmAccentColorOrangeRed.Name = "MnuItmAccentColorOrangeRed"
         Me.MnuItmAccentColorOrangeRed.Text = "Orange Red"
         '
         'MnuItmAccentColorRust
         '
+        Me.MnuItmAccentColorRust.Name = "MnuItmAccentColorRust"
         Me.MnuItmAccentColorRust.Text = "Rust"
         '
         'MnuItmAccentColorModRed
         '
+        Me.MnuItmAccentColorModRed.Name = "MnuItmAccentColorModRed"
         Me.MnuItmAccentColorModRed.Text = "Mod Red"
         '
         'MnuItmAccentColorBrickRed
         '
+        Me.MnuItmAccentColorBrickRed.Name = "MnuItmAccentColorBrickRed"
         Me.MnuItmAccentColorBrickRed.Text = "Brick Red"
         '
         'MnuItmAccentColorPaleRed
         '
+        Me.MnuItmAccentColorPaleRed.Name = "MnuItmAccentColorPaleRed"
         Me.MnuItmAccentColorPaleRed.Text = "Pale Red"
         '
         'MnuItmAccentColorRed
         '
+        Me.MnuItmAccentColorRed.Name = "MnuItmAccentColorRed"
         Me.MnuItmAccentColorRed.Text = "Red"
         '
         'MnuItmAccentColorPlumLight
         '
+        Me.MnuItmAccentColorPlumLight.Name = "MnuItmAccentColorPlumLight"
         Me.MnuItmAccentColorPlumLight.Text = "Plum Light"
         '
         'MnuItmAccentColorPlum
         '
+        Me.MnuItmAccentColorPlum.Name = "MnuItmAccentColorPlum"
         Me.MnuItmAccentColorPlum.Text = "Plum"
         '
         'MnuItmAccentColorOrchidLight
         '
+        Me.MnuItmAccentColorOrchidLight.Name = "MnuItmAccentColorOrchidLight"
         Me.MnuItmAccentColorOrchidLight.Text = "Orchid Light"
         '
         'MnuItmAccentColorOrchid
         '
+        Me.MnuItmAccentColorOrchid.Name = "MnuItmAccentColorOrchid"
         Me.MnuItmAccentColorOrchid.Text = "Orchid"
         '
         'MnuItmAccentColorBlue
         '
+        Me.MnuItmAccentColorBlue.Name = "MnuItmAccentColorBlue"
         Me.MnuItmAccentColorBlue.Text = "Blue"
         '
         'MnuItmAccentColorNavyBlue
         '
+        Me.MnuItmAccentColorNavyBlue.Name = "MnuItmAccentColorNavyBlue"
         Me.MnuItmAccentColorNavyBlue.Text = "Navy Blue"
         '
         'MnuItmAccentColorIrisPastel
         '
+        Me.MnuItmAccentColorIrisPastel.Name = "MnuItmAccentColorIrisPastel"
         Me.MnuItmAccentColorIrisPastel.Text = "Iris Pastel"
         '
         'MnuItmAccentColorIrisSpring
         '
+        Me.MnuItmAccentColorIrisSpring.Name = "MnuItmAccentColorIrisSpring"
         Me.MnuItmAccentColorIrisSpring.Text = "Iris Spring"
         '
         'MnuItmAccentColorVioletRedLight
         '
+        Me.MnuItmAccentColorVioletRedLight.Name = "MnuItmAccentColorVioletRedLight"
         Me.MnuItmAccentColorVioletRedLight.Text = "Violet Red Light"
         '
         'MnuItmAccentColorVioletRed
         '
+        Me.MnuItmAccentColorVioletRed.Name = "MnuItmAccentColorVioletRed"
         Me.MnuItmAccentColorVioletRed.Text = "Violet Red"
         '
         'MnuItmAccentColorSeafoam
         '
+        Me.MnuItmAccentColorSeafoam.Name = "MnuItmAccentColorSeafoam"
         Me.MnuItmAccentColorSeafoam.Text = "Seafoam"
         '
         'MnuItmAccentColorSeafoamTeal
         '
+        Me.MnuItmAccentColorSeafoamTeal.Name = "MnuItmAccentColorSeafoamTeal"
         Me.MnuItmAccentColorSeafoamTeal.Text = "Seafoam Teal"
         '
         'MnuItmAccentColorMintLight
         '
+        Me.MnuItmAccentColorMintLight.Name = "MnuItmAccentColorMintLight"
         Me.MnuItmAccentColorMintLight.Text = "Mint Light"
         '
         'MnuItmAccentColorMintDark
         '
+        Me.MnuItmAccentColorMintDark.Name = "MnuItmAccentColorMintDark"
         Me.MnuItmAccentColorMintDark.Text = "Mint Dark"
         '
         'MnuItmAccentColorTurfGreen
         '
+        Me.MnuItmAccentColorTurfGreen.Name = "MnuItmAccentColorTurfGreen"
         Me.MnuItmAccentColorTurfGreen.Text = "Turf Green"
         '
         'MnuItmAccentColorSportGreen
         '
+        Me.MnuItmAccentColorSportGreen.Name = "MnuItmAccentColorSportGreen"
         Me.MnuItmAccentColorSportGreen.Text = "Sport Green"
         '
         'MnuItmAccentColorMeadowGreen
         '
+        Me.MnuItmAccentColorMeadowGreen.Name = "MnuItmAccentColorMeadowGreen"
         Me.MnuItmAccentColorMeadowGreen.Text = "Meadow Green"
         '
         'MnuItmAccentColorGreen
         '
+        Me.MnuItmAccentColorGreen.Name = "MnuItmAccentColorGreen"
         Me.MnuItmAccentColorGreen.Text = "Green"
         '
         'MnuItmUiAccentColor

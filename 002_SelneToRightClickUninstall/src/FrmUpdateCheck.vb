@@ -9,14 +9,16 @@ Friend Class FrmUpdateCheck
     End Sub
 
     Private Sub BWCheckForUpdates_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BWCheckForUpdates.DoWork
-        e.Result = Updater.CheckForUpdates(CStr(e.Argument), New Version(Application.ProductVersion))
+        e.Result = Updater.CheckForUpdates(CStr(e.Argument), GetType(FrmUpdateCheck).Assembly.GetName().Version)
     End Sub
 
     ''' <summary>
     ''' Shows the answer: a newer version opens FrmUpdateNotify with its release notes in place of
     ''' this alert; otherwise the alert says that the program is up to date, or what went wrong.
+    ''' An answer that comes after the alert was closed is dropped.
     ''' </summary>
     Private Sub BWCheckForUpdates_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BWCheckForUpdates.RunWorkerCompleted
+        If IsDisposed Then Return
         _appUpdate = DirectCast(e.Result, Updater.AppUpdateInfo)
         Select Case _appUpdate.Action
             Case Updater.AppUpdateAction.UpdateAvailable
