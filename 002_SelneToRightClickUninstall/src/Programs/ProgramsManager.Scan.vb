@@ -62,7 +62,8 @@ Namespace Programs
         End Function
 
         ''' <summary>
-        ''' The scanned program whose install location holds the file, or Nothing.
+        ''' The scanned program whose install location holds the file, or Nothing; its icon is the
+        ''' file's, when the file is there.
         ''' </summary>
         Friend Shared Function FindProgram(filePath As String) As Win32App
             Using con = Database.Open(), cmd = con.CreateCommand()
@@ -76,7 +77,7 @@ Namespace Programs
                     Return New Win32App With {.Id = reader.GetInt32(0), .DisplayName = reader.GetString(1), .Publisher = If(reader.IsDBNull(2), "", reader.GetString(2)),
                         .Version = If(reader.IsDBNull(3), "", reader.GetString(3)), .InstallLocation = reader.GetString(4), .InstallDate = installDate,
                         .InstallSize = CSng(reader.GetDouble(6)), .UninstallCommandLine = reader.GetString(7), .RegistryKeyPath = reader.GetString(8),
-                        .DisplayIcon = Icon.ExtractAssociatedIcon(filePath).ToBitmap()}
+                        .DisplayIcon = If(IO.File.Exists(filePath), Icon.ExtractAssociatedIcon(filePath).ToBitmap(), Nothing)}
                 End Using
             End Using
         End Function
