@@ -70,6 +70,7 @@ Public Class InstalledProgramsTests
             Dim first = ProgramsManager.FindProgram(_file)
             Assert.Equal("Test Tool", first.DisplayName)
             Assert.Equal(_missingFolder, ProgramsManager.FindProgram(IO.Path.Combine(_missingFolder, "x")).InstallLocation)
+            Assert.Null(ProgramsManager.FindProgram(IO.Path.Combine(_folder & "2", "x")))
 
             Registry.CurrentUser.CreateSubKey(UninstallKey & "RcuTest.Tool").SetValue("DisplayName", "Test Tool 2")
             Assert.Equal("2 installed programs found.", Scan(form))

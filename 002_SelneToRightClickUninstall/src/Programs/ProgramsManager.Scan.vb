@@ -68,8 +68,9 @@ Namespace Programs
         Friend Shared Function FindProgram(filePath As String) As Win32App
             Using con = Database.Open(), cmd = con.CreateCommand()
                 cmd.CommandText = "SELECT ProgramId, DisplayName, Publisher, Version, InstallLocation, InstallDate, InstallSize, UninstallCommandLine, RegistryKeyPath FROM Programs " &
-                    "WHERE InstallLocation <> '' AND substr($file, 1, length(InstallLocation)) = InstallLocation ORDER BY length(InstallLocation) DESC"
+                    "WHERE InstallLocation <> '' AND substr($file, 1, length(rtrim(InstallLocation, $sep)) + 1) = rtrim(InstallLocation, $sep) || $sep ORDER BY length(InstallLocation) DESC"
                 cmd.Parameters.AddWithValue("$file", IO.Path.GetFullPath(filePath))
+                cmd.Parameters.AddWithValue("$sep", IO.Path.DirectorySeparatorChar.ToString())
                 Using reader = cmd.ExecuteReader()
                     If Not reader.Read() Then Return Nothing
                     Dim installDate As Date
