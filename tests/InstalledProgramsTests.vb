@@ -23,9 +23,7 @@ Public Class InstalledProgramsTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each form In Application.OpenForms.Cast(Of Form).ToList()
-            form.Dispose()
-        Next
+        CloseAllForms()
         For Each name In {"RcuTest.Tool", "RcuTest.Gone", "RcuTest.Nameless", "RcuTest.Later"}
             Registry.CurrentUser.DeleteSubKeyTree(UninstallKey & name, False)
         Next
@@ -43,13 +41,6 @@ Public Class InstalledProgramsTests
         End Using
     End Sub
 
-    Private Shared Function StartProgram(ParamArray args As String()) As Form
-        Dim form = Global.SelneTo.RightClickUninstall.My.MyApplication.CreateStartForm(args)
-        form.Show()
-        WaitFor(Function() form.Visible)
-        Return form
-    End Function
-
     Private Shared Function Scan(form As FrmMain) As String
         form.LblProgramsDescription.Text = ""
         ClickLink(form.LnkScanPrograms)
@@ -63,7 +54,7 @@ Public Class InstalledProgramsTests
 
     <Fact>
     Public Sub ScanStoresEachNamedEntryAndUpdatesItsRecordOnTheNextScan()
-        Using form = DirectCast(StartProgram(), FrmMain)
+        Using form = StartMainWindow()
             Assert.Equal("2 installed programs found.", Scan(form))
             Assert.Same(FieldImage(form, "_imgChecked"), form.PicProgramsCacheStatus.Image)
             Assert.Equal(100, form.ProgressBarScanPrograms.Value)
@@ -83,7 +74,7 @@ Public Class InstalledProgramsTests
     <Fact>
     Public Sub PeriodicScanRepeatsWhileTheWindowIsOpen()
         Dim config As New AppConfiguration With {.PeriodicProgramsScan = True}
-        Using form = DirectCast(StartProgram(), FrmMain)
+        Using form = StartMainWindow()
             Assert.True(WaitFor(Function() form.LblProgramsDescription.Text = "2 installed programs found."))
             WriteEntry("RcuTest.Later", "Later Tool", _folder, "/bin/true")
             Assert.True(WaitFor(Function() form.LblProgramsDescription.Text = "3 installed programs found."))
@@ -92,7 +83,7 @@ Public Class InstalledProgramsTests
 
     <Fact>
     Public Sub ToggleLinkAddsAndRemovesTheRightClickCommand()
-        Using form = DirectCast(StartProgram(), FrmMain)
+        Using form = StartMainWindow()
             Assert.Same(FieldImage(form, "_imgAlert"), form.PicUninstallCmdStatus.Image)
             ClickLink(form.LnkToggleUninstallCmd)
             Using command = Registry.CurrentUser.OpenSubKey(FrmMain.UNINSTALL_CMD_REG_KEY & "\command")

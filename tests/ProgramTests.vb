@@ -12,17 +12,8 @@ Public Class ProgramTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each form In Application.OpenForms.Cast(Of Form).ToList()
-            form.Dispose()
-        Next
+        CloseAllForms()
     End Sub
-
-    Private Shared Function StartMainWindow() As FrmMain
-        Dim form = DirectCast(Global.SelneTo.RightClickUninstall.My.MyApplication.CreateStartForm(New List(Of String)), FrmMain)
-        form.Show()
-        WaitFor(Function() form.Visible)
-        Return form
-    End Function
 
     <Fact>
     Public Sub RightClickMenuOpensAboutSettingsAndUpdateCheck()

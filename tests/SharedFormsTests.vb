@@ -8,8 +8,7 @@ Public Class SharedFormsTests
 
     <Fact>
     Public Sub FeedbackMenuItemOpensFeedbackFormWithItsOptions()
-        Using main = DirectCast(Global.SelneTo.RightClickUninstall.My.MyApplication.CreateStartForm(New List(Of String)), FrmMain)
-            main.Show()
+        Using main = StartMainWindow()
             Dim feedback = AnswerModal(Sub() main.MnuItmFeedback.PerformClick(), Sub(f)
                 Dim form = Assert.IsType(Of FeedbackForm)(f)
                 Assert.NotNull(form.SuggestionPictureBox.Image)

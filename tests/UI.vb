@@ -1,11 +1,32 @@
-' Helpers of the tests: a fresh settings database for each test class, letting the WinForms queue
-' run until a condition holds, and answering a modal window that an action opens.
+' Helpers of the tests: a fresh settings database for each test class, starting the program as it
+' starts itself, letting the WinForms queue run until a condition holds, answering a modal window
+' that an action opens, and closing the windows that a test left open.
 Imports SelneTo.RightClickUninstall.Configuration.AppSettings
 
 Public Module UI
 
     Public Sub UseFreshDatabase()
         Database.FilePath = IO.Path.Combine(IO.Path.GetTempPath(), "rcu-tests", Guid.NewGuid().ToString("N"), "test.db")
+    End Sub
+
+    ''' <summary>
+    ''' The window that the program opens at its start with these arguments, shown.
+    ''' </summary>
+    Public Function StartProgram(ParamArray args As String()) As Form
+        Dim form = Global.SelneTo.RightClickUninstall.My.MyApplication.CreateStartForm(args)
+        form.Show()
+        WaitFor(Function() form.Visible)
+        Return form
+    End Function
+
+    Friend Function StartMainWindow() As SelneTo.RightClickUninstall.FrmMain
+        Return DirectCast(StartProgram(), SelneTo.RightClickUninstall.FrmMain)
+    End Function
+
+    Public Sub CloseAllForms()
+        For Each form In Application.OpenForms.Cast(Of Form).ToList()
+            form.Dispose()
+        Next
     End Sub
 
     Public Function WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 20) As Boolean
