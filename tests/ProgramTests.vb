@@ -93,6 +93,26 @@ Public Class ProgramTests
     End Sub
 
     <Fact>
+    Public Sub ReportShowsDetailsWhileCheckedAndContinueLeavesTheProgramRunning()
+        Dim main = StartMainWindow()
+        Dim app As New Global.SelneTo.RightClickUninstall.My.MyApplication
+        Dim handler = app.GetType().GetMethod("MyApplication_UnhandledException", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        handler.Invoke(app, {app, New ApplicationServices.UnhandledExceptionEventArgs(True, New InvalidOperationException("Broken on purpose"))})
+        Dim report = Application.OpenForms.OfType(Of FrmExceptionReport).Single()
+        Assert.True(WaitFor(Function() report.Visible))
+        Assert.False(report.TxtException.Visible)
+        report.ChkDetails.Checked = True
+        Assert.True(report.TxtException.Visible)
+        report.ChkDetails.Checked = False
+        Assert.False(report.TxtException.Visible)
+
+        report.BtnContinue.PerformClick()
+        Assert.True(WaitFor(Function() report.IsDisposed))
+        Assert.True(main.Visible)
+        Assert.Same(main, Application.OpenForms.Cast(Of Form).Single())
+    End Sub
+
+    <Fact>
     Public Sub UpdateCheckShowsTheNewerVersionOrTheError()
         Dim folder = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", "update-server")
         Using server = Process.Start(New ProcessStartInfo("python3", $"-m http.server 8765 --bind 127.0.0.1 -d ""{folder}""") With {.UseShellExecute = False, .RedirectStandardError = True})

@@ -1,7 +1,8 @@
 ' Code-behind for the exception report dialog. Its Load handler sets the window icon from the
 ' running executable, assigns BtnExit_Click to the base form's OnCloseClick delegate and
 ' FrmExceptionReport_ThemeChanged to OnThemeChanged, and then calls Show. BtnExit_Click ends the
-' program through ExitApp.
+' program through ExitApp, BtnContinue_Click closes the report alone, BtnRestart_Click starts the
+' program again, and ChkDetails shows the exception text while it is checked.
 Imports SelneTo.RightClickUninstall.My.Resources
 Partial Friend Class FrmExceptionReport
 
@@ -38,6 +39,9 @@ Partial Friend Class FrmExceptionReport
         ' Set the delegate for the theme change
         OnThemeChanged = AddressOf FrmExceptionReport_ThemeChanged
 
+        ' Show the details as the check box says
+        TxtException.Visible = ChkDetails.Checked
+
         ' Show the form
         Show()
 
@@ -59,6 +63,43 @@ Partial Friend Class FrmExceptionReport
 
         ' Exit the program
         ExitApp()
+
+    End Sub
+
+    ''' <summary>
+    ''' Handles the Click event of the BtnContinue
+    ''' </summary>
+    ''' <param name="sender">The source of the event.</param>
+    ''' <param name="e">The <see cref="EventArgs"/> instance containing the event data.</param>
+    Private Sub BtnContinue_Click(sender As Object, e As EventArgs) Handles BtnContinue.Click
+
+        ' Close the report and go on with the program
+        OnCloseClick = Nothing
+        Close()
+
+    End Sub
+
+    ''' <summary>
+    ''' Handles the Click event of the BtnRestart
+    ''' </summary>
+    ''' <param name="sender">The source of the event.</param>
+    ''' <param name="e">The <see cref="EventArgs"/> instance containing the event data.</param>
+    Private Sub BtnRestart_Click(sender As Object, e As EventArgs) Handles BtnRestart.Click
+
+        ' Restart the program
+        Application.Restart()
+
+    End Sub
+
+    ''' <summary>
+    ''' Handles the CheckedChanged event of the ChkDetails
+    ''' </summary>
+    ''' <param name="sender">The source of the event.</param>
+    ''' <param name="e">The <see cref="EventArgs"/> instance containing the event data.</param>
+    Private Sub ChkDetails_CheckedChanged(sender As Object, e As EventArgs) Handles ChkDetails.CheckedChanged
+
+        ' Show the details while the box is checked
+        TxtException.Visible = ChkDetails.Checked
 
     End Sub
 
