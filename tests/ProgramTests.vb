@@ -47,6 +47,23 @@ Public Class ProgramTests
     End Sub
 
     <Fact>
+    Public Sub WindowOpenedAfterTheMainWindowTakesTheStoredTheme()
+        Dim config As New AppConfiguration
+        config.AppUIMode = UIColorMode.Nox
+        config.AppUIAccentColor = UIAccentColor.Red
+        Dim back As Color, link As Color
+        Using form = StartMainWindow()
+            AnswerModal(Sub() form.MnuItmAbout.PerformClick(), Sub(f)
+                                                                   back = f.BackColor
+                                                                   link = DirectCast(f, FrmAbout).LnkProductPage.LinkColor
+                                                               End Sub)
+            Assert.Equal(config.EffectiveAppUIAccentColor, form.LnkToggleUninstallCmd.LinkColor)
+        End Using
+        Assert.Equal(Color.FromArgb(32, 32, 32), back)
+        Assert.Equal(config.EffectiveAppUIAccentColor, link)
+    End Sub
+
+    <Fact>
     Public Sub SettingsTogglesStoreTheirValuesForTheNextStart()
         Using form As New FrmSettings
             form.Show()

@@ -18,7 +18,7 @@ Partial Friend Class FeedbackForm
         normalBackColor = Color.White
         hoverBackColor = Color.FromName("GradientInactiveCaption")
         selectedBackColor = Color.FromName("GradientInactiveCaption")
-        normalForeColor = SystemColors.ControlText
+        normalForeColor = Color.Empty
         hoverForeColor = SystemColors.HotTrack
         selectedForeColor = SystemColors.Highlight
     End Sub

@@ -39,6 +39,12 @@ Partial Friend Class FrmExceptionReport
         ' Set the delegate for the theme change
         OnThemeChanged = AddressOf FrmExceptionReport_ThemeChanged
 
+        ' Take the stored theme, where the settings can be read
+        Try
+            UIThemes.ThemeManager.ApplyTheme()
+        Catch ex As Exception
+        End Try
+
         ' Show the details as the check box says
         TxtException.Visible = ChkDetails.Checked
 

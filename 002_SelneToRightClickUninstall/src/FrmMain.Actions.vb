@@ -37,6 +37,8 @@ Partial Friend Class FrmMain
         BtnDonate.ForeColor = FrmTheme.MainTextColor
         LnkScanPrograms.LinkColor = FrmTheme.LinkColor
         LnkScanPrograms.ActiveLinkColor = FrmTheme.MainColorHover_Main
+        LnkToggleUninstallCmd.LinkColor = FrmTheme.LinkColor
+        LnkToggleUninstallCmd.ActiveLinkColor = FrmTheme.MainColorHover_Main
         Dim config As New AppConfiguration
         MnuItmUiModeLight.Checked = config.AppUIMode = UIColorMode.Lumos
         MnuItmUiModeDark.Checked = config.AppUIMode = UIColorMode.Nox
@@ -64,6 +66,7 @@ Partial Friend Class FrmMain
     Private Sub MnuItmFeedback_Click(sender As Object, e As EventArgs) Handles MnuItmFeedback.Click
         Dim form As New FeedbackForm
         form.Show(Me)
+        ThemeManager.ApplyTheme()
     End Sub
 
     Private Sub MnuItmUiMode_Click(sender As Object, e As EventArgs) Handles MnuItmUiModeLight.Click, MnuItmUiModeDark.Click, MnuItmUiModeSystem.Click

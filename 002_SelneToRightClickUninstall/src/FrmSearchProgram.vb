@@ -20,6 +20,10 @@ Friend Class FrmSearchProgram
 #End Region
 
 #Region "FormEvents"
+	Private Sub FrmSearchProgram_Load(sender As Object, e As EventArgs) Handles Me.Load
+		UIThemes.ThemeManager.ApplyTheme()
+	End Sub
+
 #Region "Events"
 #Region "Buttons"
 #End Region

@@ -8,6 +8,7 @@ Friend Class FrmSettings
     Private ReadOnly _config As New Configuration.AppConfiguration
 
     Private Sub FrmSettings_Load(sender As Object, e As EventArgs) Handles Me.Load
+        UIThemes.ThemeManager.ApplyTheme()
         ToggleDebugMode.Toggled = _config.DebugModeEnabled
         ToggleAutoSendError.Toggled = _config.AutoSendError
         ToggleExtendFeedbackInfo.Toggled = _config.ExtendFeedbackInfo

@@ -26,6 +26,10 @@ Friend Class FrmUninstallProgram
 		LnkInstallLocation.Text = app.InstallLocation
 	End Sub
 
+	Private Sub FrmUninstallProgram_Load(sender As Object, e As EventArgs) Handles Me.Load
+		UIThemes.ThemeManager.ApplyTheme()
+	End Sub
+
     Private Sub OpenInstallLocation(sender As Object, e As EventArgs) Handles LnkInstallLocation.LinkClicked
 		Dim folder_path As String = Me._shortcutPath
 		'Check requirements

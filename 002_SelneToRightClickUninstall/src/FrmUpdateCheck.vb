@@ -4,6 +4,10 @@ Friend Class FrmUpdateCheck
 
     Private _appUpdate As Updater.AppUpdateInfo
 
+    Private Sub FrmUpdateCheck_Load(sender As Object, e As EventArgs) Handles Me.Load
+        UIThemes.ThemeManager.ApplyTheme()
+    End Sub
+
     Private Sub FrmUpdateCheck_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         BWCheckForUpdates.RunWorkerAsync(My.Settings.UpdateServerUrl)
     End Sub

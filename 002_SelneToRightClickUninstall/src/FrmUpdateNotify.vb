@@ -15,6 +15,10 @@ Friend Class FrmUpdateNotify
         LblDiagnosticInfo.Text = $"Installed version: {Application.ProductVersion}"
     End Sub
 
+    Private Sub FrmUpdateNotify_Load(sender As Object, e As EventArgs) Handles Me.Load
+        UIThemes.ThemeManager.ApplyTheme()
+    End Sub
+
     Private Sub BtnUpdateLater_Click(sender As Object, e As EventArgs) Handles BtnUpdateLater.Click
         Close()
     End Sub

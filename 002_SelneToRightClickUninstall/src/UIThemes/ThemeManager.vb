@@ -1,5 +1,6 @@
 ' Applies the stored colour mode and accent colour to the open windows of the program: the theme's
-' context menu renderer, light or dark flat controls, and the accent colours the forms read.
+' context menu renderer, light or dark flat controls, links in the accent colour, and the accent colours
+' the forms read.
 Imports SelneTo.FlatUI
 Imports SelneTo.FlatUI.Theme
 Imports SelneTo.RightClickUninstall.Configuration
@@ -35,6 +36,7 @@ Namespace UIThemes
         Private Sub ApplyTheme(control As Control, mode As ControlUIMode, accent As Color)
             Dim flat = TryCast(control, IFlatControl)
             If flat IsNot Nothing Then flat.UIMode = mode : flat.AccentColor = accent
+            If TypeOf control Is LinkLabel Then DirectCast(control, LinkLabel).LinkColor = accent
             For Each child As Control In control.Controls
                 ApplyTheme(child, mode, accent)
             Next
