@@ -130,6 +130,30 @@ Public Class ProgramTests
     End Sub
 
     <Fact>
+    Public Sub ErrorReportIsSentByItsButtonOrAtOnceWithAutoSendError()
+        Dim reports As String = Nothing
+        Dim service = StartFeedbackService(reports)
+        Try
+            Using report As New FrmExceptionReport(New InvalidOperationException("Sent by the button"))
+                report.Show()
+                report.BtnSend.PerformClick()
+                Assert.Equal(TextResources.ThankYouMessage, report.LblMsg.Text)
+            End Using
+            Assert.Contains("Sent by the button", IO.File.ReadAllText(IO.Directory.GetFiles(reports).Single()))
+
+            Dim config As New AppConfiguration
+            config.AutoSendError = True
+            Dim app As New Global.SelneTo.RightClickUninstall.My.MyApplication
+            Dim handler = app.GetType().GetMethod("MyApplication_UnhandledException", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            handler.Invoke(app, {app, New ApplicationServices.UnhandledExceptionEventArgs(True, New InvalidOperationException("Sent at once"))})
+            Assert.Empty(Application.OpenForms.OfType(Of FrmExceptionReport))
+            Assert.Contains(IO.Directory.GetFiles(reports), Function(f) IO.File.ReadAllText(f).Contains("Sent at once"))
+        Finally
+            service.Kill()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub UpdateCheckShowsTheNewerVersionOrTheError()
         Dim folder = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", "update-server")
         Using server = Process.Start(New ProcessStartInfo("python3", $"-m http.server 8765 --bind 127.0.0.1 -d ""{folder}""") With {.UseShellExecute = False, .RedirectStandardError = True})

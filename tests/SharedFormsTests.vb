@@ -51,6 +51,48 @@ Public Class SharedFormsTests
     End Sub
 
     <Fact>
+    Public Sub FeedbackSendsItsFieldsAndFileAndTellsTheOutcome()
+        Dim reports As String = Nothing
+        Dim config As New Configuration.AppConfiguration
+        config.ExtendFeedbackInfo = True
+        Dim file = IO.Path.GetTempFileName()
+        IO.File.WriteAllText(file, "attached content")
+        Dim service = StartFeedbackService(reports)
+        Try
+            Using main = StartMainWindow()
+                main.MnuItmFeedback.PerformClick()
+                Dim form = Application.OpenForms.OfType(Of FeedbackForm).Single()
+                form.FeedbackTextBox.Text = "The list is empty"
+                form.EmailTextBox.Text = "user@example.org"
+                Raise(form.BugReportPictureBox, "OnClick")
+                form.GetType().GetMethod("SetAttachedFile", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form, {file})
+                Dim said As String = Nothing
+                Dim send = Sub() AnswerModal(Sub() form.SendButton.PerformClick(), Sub(box) said = MessageText(box))
+
+                send()
+                Assert.Equal(TextResources.ThankYouMessage, said)
+                Dim report = IO.File.ReadAllText(IO.Directory.GetFiles(reports).Single())
+                For Each part In {"The list is empty", "user@example.org", form.BugReportLabel.Text, "1.0.0", Environment.OSVersion.VersionString, IO.Path.GetFileName(file), "attached content"}
+                    Assert.Contains(part, report)
+                Next
+
+                form.FeedbackTextBox.Text = ""
+                send()
+                Assert.Equal(TextResources.ServerOfflineMessage, said)
+                Assert.Single(IO.Directory.GetFiles(reports))
+
+                service.Kill()
+                service.WaitForExit()
+                form.FeedbackTextBox.Text = "Again"
+                send()
+                Assert.Equal(TextResources.NetworkErrorMessage, said)
+            End Using
+        Finally
+            If Not service.HasExited Then service.Kill()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub CloseButtonClosesFeedbackForm()
         Dim form As New FeedbackForm
         form.Show()

@@ -1,6 +1,7 @@
 ' Helpers of the tests: a fresh settings database for each test class, starting the program as it
-' starts itself, letting the WinForms queue run until a condition holds, answering a modal window
-' that an action opens, and closing the windows that a test left open.
+' starts itself, starting the feedback service's stand-in, letting the WinForms queue run until a
+' condition holds, answering a modal window that an action opens, reading a message box, and
+' closing the windows that a test left open.
 Imports SelneTo.RightClickUninstall.Configuration.AppSettings
 
 Public Module UI
@@ -21,6 +22,18 @@ Public Module UI
 
     Friend Function StartMainWindow() As SelneTo.RightClickUninstall.FrmMain
         Return DirectCast(StartProgram(), SelneTo.RightClickUninstall.FrmMain)
+    End Function
+
+    ''' <summary>
+    ''' The feedback service's stand-in on the address that the settings name, keeping its reports
+    ''' in a new folder of its own.
+    ''' </summary>
+    Public Function StartFeedbackService(ByRef reports As String) As Process
+        reports = IO.Path.Combine(IO.Path.GetTempPath(), "rcu-tests", Guid.NewGuid().ToString("N"))
+        Dim exe = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", "feedback-server", "bin", "Debug", "net48", "FeedbackServer.exe")
+        Dim service = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" http://localhost:8766/ ""{reports}""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        service.StandardOutput.ReadLine()
+        Return service
     End Function
 
     Public Sub CloseAllForms()
@@ -76,5 +89,12 @@ Public Module Input
     Public Sub ClickLink(link As LinkLabel)
         Raise(link, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(link.Links(0)))
     End Sub
+
+    ''' <summary>
+    ''' The text of a message box, as Mono's message box window keeps it.
+    ''' </summary>
+    Public Function MessageText(box As Form) As String
+        Return CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(box))
+    End Function
 
 End Module

@@ -53,6 +53,28 @@ Partial Friend Class FeedbackForm
         RemoveAttachedFileLink.Visible = path IsNot Nothing
     End Sub
 
+    ''' <summary>
+    ''' Sends the form's report on SubmitWorker, with what the program handed over in SharedState,
+    ''' showing ProgressPictureBox meanwhile.
+    ''' </summary>
+    Private Sub SendButton_Click(sender As Object, e As EventArgs) Handles SendButton.Click
+        If SubmitWorker.IsBusy Then Return
+        Dim selected = {(SuggestionPictureBox, SuggestionLabel), (BugReportPictureBox, BugReportLabel), (QuestionPictureBox, QuestionLabel), (OthersPictureBox, OthersLabel)}.FirstOrDefault(Function(pair) pair.Item1.Selected)
+        ProgressPictureBox.Visible = True
+        SubmitWorker.RunWorkerAsync(New FeedbackReport With {
+            .Message = FeedbackTextBox.Text, .Email = EmailTextBox.Text, .Category = selected.Item2?.Text, .Version = AssemblyVersion?.ToString(),
+            .OperatingSystem = ActiveContext?.OperatingSystem, .Language = ActiveContext?.Language})
+    End Sub
+
+    Private Sub SubmitWorker_DoWork(sender As Object, e As ComponentModel.DoWorkEventArgs) Handles SubmitWorker.DoWork
+        e.Result = DirectCast(e.Argument, FeedbackReport).Send(client, My.Settings.FeedbackServerUrl, attachedFilePath)
+    End Sub
+
+    Private Sub SubmitWorker_RunWorkerCompleted(sender As Object, e As ComponentModel.RunWorkerCompletedEventArgs) Handles SubmitWorker.RunWorkerCompleted
+        ProgressPictureBox.Visible = False
+        MessageBox.Show(Me, CStr(e.Result), Text)
+    End Sub
+
     Private Sub CloseButton_Click(sender As Object, e As EventArgs) Handles CloseButton.Click
         Close()
     End Sub

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Holds the fields of one feedback report as plain properties, each backed by a private field and
-''' passed through with no checks or conversion. Nothing is computed here; callers fill the
-''' properties in and read them back.
+''' passed through with no checks or conversion. Callers fill the properties in, read them back, and
+''' send the report to the feedback service.
 ''' </summary>
 Friend Class FeedbackReport
     ''' <summary>
@@ -121,4 +121,24 @@ Friend Class FeedbackReport
             _includeLogs = value
         End Set
     End Property
+
+    ''' <summary>
+    ''' Posts the report's fields, with the attached file where there is one, to the feedback
+    ''' service as form data, and returns the message that tells the outcome.
+    ''' </summary>
+    Friend Function Send(client As Net.Http.HttpClient, url As String, Optional attachedFilePath As String = Nothing) As String
+        Using content As New Net.Http.MultipartFormDataContent
+            For Each field In {("message", Message), ("email", Email), ("category", Category), ("version", Version), ("os", OperatingSystem), ("language", Language)}
+                If field.Item2 IsNot Nothing Then content.Add(New Net.Http.StringContent(field.Item2), field.Item1)
+            Next
+            If attachedFilePath IsNot Nothing Then content.Add(New Net.Http.ByteArrayContent(IO.File.ReadAllBytes(attachedFilePath)), "attachment", IO.Path.GetFileName(attachedFilePath))
+            Try
+                Using response = client.PostAsync(url, content).GetAwaiter().GetResult()
+                    Return If(response.IsSuccessStatusCode, TextResources.ThankYouMessage, TextResources.ServerOfflineMessage)
+                End Using
+            Catch ex As Net.Http.HttpRequestException
+                Return TextResources.NetworkErrorMessage
+            End Try
+        End Using
+    End Function
 End Class

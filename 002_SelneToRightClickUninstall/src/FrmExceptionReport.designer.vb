@@ -32,7 +32,6 @@ Partial Class FrmExceptionReport
         '
         Me.PnlHdr.Dock = DockStyle.Top
         Me.PnlHdr.Size = New System.Drawing.Size(480, 52)
-        Me.Controls.Add(Me.PnlHdr)
         '
         'PicHdr
         '
@@ -52,6 +51,7 @@ Partial Class FrmExceptionReport
         '
         Me.PnlMain.Dock = DockStyle.Fill
         Me.Controls.Add(Me.PnlMain)
+        Me.Controls.Add(Me.PnlHdr)
         '
         'TxtException
         '

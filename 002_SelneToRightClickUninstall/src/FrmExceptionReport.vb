@@ -1,7 +1,7 @@
 ' Code-behind for the exception report dialog. Its Load handler sets the window icon from the
 ' running executable, assigns BtnExit_Click to the base form's OnCloseClick delegate and
 ' FrmExceptionReport_ThemeChanged to OnThemeChanged, and then calls Show. BtnExit_Click ends the
-' program through ExitApp, BtnContinue_Click closes the report alone, BtnRestart_Click starts the
+' program through ExitApp, BtnSend_Click sends the report, BtnContinue_Click closes the report alone, BtnRestart_Click starts the
 ' program again, and ChkDetails shows the exception text while it is checked.
 Imports SelneTo.RightClickUninstall.My.Resources
 Partial Friend Class FrmExceptionReport
@@ -71,6 +71,28 @@ Partial Friend Class FrmExceptionReport
         ExitApp()
 
     End Sub
+
+    ''' <summary>
+    ''' Handles the Click event of the BtnSend
+    ''' </summary>
+    ''' <param name="sender">The source of the event.</param>
+    ''' <param name="e">The <see cref="EventArgs"/> instance containing the event data.</param>
+    Private Sub BtnSend_Click(sender As Object, e As EventArgs) Handles BtnSend.Click
+
+        ' Send the report and show the outcome
+        LblMsg.Text = SendReport()
+
+    End Sub
+
+    ''' <summary>
+    ''' Posts the exception text and the program's version to the feedback service and returns the
+    ''' message that tells the outcome.
+    ''' </summary>
+    Friend Function SendReport() As String
+        Using client As New Net.Http.HttpClient
+            Return New FeedbackReport With {.Message = TxtException.Text, .Version = GetType(FrmExceptionReport).Assembly.GetName().Version.ToString()}.Send(client, My.Settings.FeedbackServerUrl)
+        End Using
+    End Function
 
     ''' <summary>
     ''' Handles the Click event of the BtnContinue

@@ -63,7 +63,14 @@ Partial Friend Class FrmMain
         form.Show(Me)
     End Sub
 
+    ''' <summary>
+    ''' Hands the program's version, and the system details while ExtendFeedbackInfo is on, to the
+    ''' feedback form through SharedState.
+    ''' </summary>
     Private Sub MnuItmFeedback_Click(sender As Object, e As EventArgs) Handles MnuItmFeedback.Click
+        SharedState.AssemblyVersion = GetType(FrmMain).Assembly.GetName().Version
+        SharedState.ActiveContext = If(New AppConfiguration().ExtendFeedbackInfo,
+            New FeedbackReport With {.OperatingSystem = Environment.OSVersion.VersionString, .Language = Globalization.CultureInfo.CurrentUICulture.Name}, New FeedbackReport)
         Dim form As New FeedbackForm
         form.Show(Me)
         ThemeManager.ApplyTheme()

@@ -39,6 +39,17 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("http://localhost:8766/feedback")>
+        Public Property FeedbackServerUrl() As String
+            Get
+                Return CType(Me("FeedbackServerUrl"), String)
+            End Get
+            Set
+                Me("FeedbackServerUrl") = Value
+            End Set
+        End Property
     End Class
 End Namespace
 

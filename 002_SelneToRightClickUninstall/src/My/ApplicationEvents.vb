@@ -17,10 +17,21 @@ Namespace My
             Return New FrmSearchProgram(args(0))
         End Function
 
+        ''' <summary>
+        ''' Shows the error report; with AutoSendError on, sends it at once in its place. Settings that
+        ''' can't be read show the report.
+        ''' </summary>
         Private Sub MyApplication_UnhandledException(sender As Object, e As UnhandledExceptionEventArgs) Handles Me.UnhandledException
             e.ExitApplication = False
             Dim report As New FrmExceptionReport(e.Exception)
-            report.Show()
+            Dim autoSend As Boolean
+            Try
+                autoSend = New Configuration.AppConfiguration().AutoSendError
+            Catch ex As Exception
+            End Try
+            If Not autoSend Then report.Show() : Return
+            report.SendReport()
+            report.Dispose()
         End Sub
 
     End Class

@@ -1,4 +1,4 @@
-' The program's own settings: the address of the update server.
+' The program's own settings: the addresses of the update server and of the feedback service.
 Namespace My
 
     Partial Friend NotInheritable Class MySettings
@@ -20,6 +20,17 @@ Namespace My
             End Get
             Set
                 Me("UpdateServerUrl") = Value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("http://localhost:8766/feedback")>
+        Public Property FeedbackServerUrl() As String
+            Get
+                Return CType(Me("FeedbackServerUrl"), String)
+            End Get
+            Set
+                Me("FeedbackServerUrl") = Value
             End Set
         End Property
     End Class
