@@ -61,9 +61,9 @@ Partial Class FeedbackForm
         Me.OptionsPanel.Controls.Add(Me.QuestionLabel)
         Me.OptionsPanel.Controls.Add(Me.OthersPictureBox)
         Me.OptionsPanel.Controls.Add(Me.OthersLabel)
-        Me.OptionsPanel.FlowDirection = System.Windows.Forms.FlowDirection.TopDown
+        Me.OptionsPanel.FlowDirection = System.Windows.Forms.FlowDirection.LeftToRight
         Me.OptionsPanel.Location = New System.Drawing.Point(12, 12)
-        Me.OptionsPanel.Size = New System.Drawing.Size(456, 184)
+        Me.OptionsPanel.Size = New System.Drawing.Size(456, 216)
         Me.OptionsPanel.WrapContents = True
         '
         'Option picture boxes and their labels
@@ -71,39 +71,39 @@ Partial Class FeedbackForm
         Me.SuggestionPictureBox.Image = ImageResources.SuggestionImage
         Me.SuggestionPictureBox.Size = New System.Drawing.Size(48, 48)
         Me.SuggestionPictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
-        Me.SuggestionLabel.Size = New System.Drawing.Size(210, 40)
+        Me.SuggestionLabel.Size = New System.Drawing.Size(396, 48)
         Me.SuggestionLabel.Text = TextResources.SuggestionTitle
         Me.BugReportPictureBox.Image = ImageResources.BugReportImage
         Me.BugReportPictureBox.Size = New System.Drawing.Size(48, 48)
         Me.BugReportPictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
-        Me.BugReportLabel.Size = New System.Drawing.Size(210, 40)
+        Me.BugReportLabel.Size = New System.Drawing.Size(396, 48)
         Me.BugReportLabel.Text = TextResources.BugReportTitle
         Me.QuestionPictureBox.Image = ImageResources.QuestionImage
         Me.QuestionPictureBox.Size = New System.Drawing.Size(48, 48)
         Me.QuestionPictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
-        Me.QuestionLabel.Size = New System.Drawing.Size(210, 40)
+        Me.QuestionLabel.Size = New System.Drawing.Size(396, 48)
         Me.QuestionLabel.Text = TextResources.QuestionTitle
         Me.OthersPictureBox.Image = ImageResources.OthersImage
         Me.OthersPictureBox.Size = New System.Drawing.Size(48, 48)
         Me.OthersPictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
-        Me.OthersLabel.Size = New System.Drawing.Size(210, 40)
+        Me.OthersLabel.Size = New System.Drawing.Size(396, 48)
         Me.OthersLabel.Text = TextResources.OthersTitle
         '
         'FeedbackTextBox
         '
-        Me.FeedbackTextBox.Location = New System.Drawing.Point(12, 202)
+        Me.FeedbackTextBox.Location = New System.Drawing.Point(12, 234)
         Me.FeedbackTextBox.Multiline = True
         Me.FeedbackTextBox.Size = New System.Drawing.Size(456, 110)
         '
         'EmailTextBox
         '
-        Me.EmailTextBox.Location = New System.Drawing.Point(12, 318)
+        Me.EmailTextBox.Location = New System.Drawing.Point(12, 350)
         Me.EmailTextBox.Size = New System.Drawing.Size(456, 23)
         Me.InfoToolTip.SetToolTip(Me.EmailTextBox, TextResources.EmptyFieldMessage)
         '
         'ScreenshotLinkLabel
         '
-        Me.ScreenshotLinkLabel.Location = New System.Drawing.Point(12, 348)
+        Me.ScreenshotLinkLabel.Location = New System.Drawing.Point(12, 380)
         Me.ScreenshotLinkLabel.Size = New System.Drawing.Size(456, 20)
         Me.ScreenshotLinkLabel.Text = TextResources.ScreenshotText
         '
@@ -112,15 +112,15 @@ Partial Class FeedbackForm
         Me.AttachedFilePanel.Controls.Add(Me.AttachFileLink)
         Me.AttachedFilePanel.Controls.Add(Me.AttachedFileNameLabel)
         Me.AttachedFilePanel.Controls.Add(Me.RemoveAttachedFileLink)
-        Me.AttachedFilePanel.Location = New System.Drawing.Point(12, 372)
+        Me.AttachedFilePanel.Location = New System.Drawing.Point(12, 404)
         Me.AttachedFilePanel.Size = New System.Drawing.Size(456, 24)
         Me.AttachFileLink.Location = New System.Drawing.Point(0, 2)
         Me.AttachFileLink.Size = New System.Drawing.Size(120, 20)
         Me.AttachFileLink.Text = TextResources.AttachFileText
         Me.AttachedFileNameLabel.Location = New System.Drawing.Point(124, 2)
-        Me.AttachedFileNameLabel.Size = New System.Drawing.Size(212, 20)
-        Me.RemoveAttachedFileLink.Location = New System.Drawing.Point(340, 2)
-        Me.RemoveAttachedFileLink.Size = New System.Drawing.Size(116, 20)
+        Me.AttachedFileNameLabel.Size = New System.Drawing.Size(172, 20)
+        Me.RemoveAttachedFileLink.Location = New System.Drawing.Point(300, 2)
+        Me.RemoveAttachedFileLink.Size = New System.Drawing.Size(156, 20)
         Me.RemoveAttachedFileLink.Text = TextResources.RemoveFileText
         Me.RemoveAttachedFileLink.Visible = False
         '
@@ -141,24 +141,24 @@ Partial Class FeedbackForm
         Me.BottomPanel.Controls.Add(Me.SendButton)
         Me.BottomPanel.Controls.Add(Me.CloseButton)
         Me.BottomPanel.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.BottomPanel.Size = New System.Drawing.Size(480, 48)
-        Me.PrivacyPolicyLink.Location = New System.Drawing.Point(12, 16)
-        Me.PrivacyPolicyLink.Size = New System.Drawing.Size(110, 20)
+        Me.BottomPanel.Size = New System.Drawing.Size(480, 112)
+        Me.PrivacyPolicyLink.Location = New System.Drawing.Point(12, 12)
+        Me.PrivacyPolicyLink.Size = New System.Drawing.Size(280, 20)
         Me.PrivacyPolicyLink.Text = TextResources.PrivacyLinkText
         Me.ProgressPictureBox.Image = ImageResources.ProgressImage
-        Me.ProgressPictureBox.Location = New System.Drawing.Point(126, 12)
+        Me.ProgressPictureBox.Location = New System.Drawing.Point(444, 8)
         Me.ProgressPictureBox.Size = New System.Drawing.Size(24, 24)
         Me.ProgressPictureBox.Visible = False
-        Me.SupportTicketButton.Location = New System.Drawing.Point(156, 10)
-        Me.SupportTicketButton.Size = New System.Drawing.Size(100, 28)
+        Me.SupportTicketButton.Location = New System.Drawing.Point(12, 40)
+        Me.SupportTicketButton.Size = New System.Drawing.Size(180, 28)
         Me.SupportTicketButton.Text = TextResources.AskExpertText
         Me.SendButton.Image = ImageResources.SendImage
-        Me.SendButton.Location = New System.Drawing.Point(262, 10)
-        Me.SendButton.Size = New System.Drawing.Size(100, 28)
+        Me.SendButton.Location = New System.Drawing.Point(12, 74)
+        Me.SendButton.Size = New System.Drawing.Size(456, 28)
         Me.SendButton.Text = TextResources.ConfirmText
         Me.CloseButton.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.CloseButton.Location = New System.Drawing.Point(368, 10)
-        Me.CloseButton.Size = New System.Drawing.Size(100, 28)
+        Me.CloseButton.Location = New System.Drawing.Point(248, 40)
+        Me.CloseButton.Size = New System.Drawing.Size(220, 28)
         Me.CloseButton.Text = TextResources.CategoryLabelText
         '
         'OpenFileDialog
@@ -168,7 +168,7 @@ Partial Class FeedbackForm
         'FeedbackForm
         '
         Me.CancelButton = Me.CloseButton
-        Me.ClientSize = New System.Drawing.Size(480, 456)
+        Me.ClientSize = New System.Drawing.Size(480, 552)
         Me.Controls.Add(Me.MainPanel)
         Me.Controls.Add(Me.BottomPanel)
         Me.Icon = ImageResources.AppIcon
