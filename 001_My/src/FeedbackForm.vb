@@ -24,15 +24,20 @@ Partial Friend Class FeedbackForm
     End Sub
 
     ''' <summary>
+    ''' The category options: each option box with its label.
+    ''' </summary>
+    Private Function CategoryOptions() As (Box As SelectablePictureBox, Label As Label)()
+        Return {(SuggestionPictureBox, SuggestionLabel), (BugReportPictureBox, BugReportLabel), (QuestionPictureBox, QuestionLabel), (OthersPictureBox, OthersLabel)}
+    End Function
+
+    ''' <summary>
     ''' Selects the clicked category's option box and clears the others, so one category is
     ''' selected at a time.
     ''' </summary>
     Private Sub OptionPictureBox_Click(sender As Object, e As EventArgs) Handles SuggestionPictureBox.Click, BugReportPictureBox.Click, QuestionPictureBox.Click, OthersPictureBox.Click
-        For Each box As SelectablePictureBox In {SuggestionPictureBox, BugReportPictureBox, QuestionPictureBox, OthersPictureBox}
-            box.Selected = box Is sender
-        Next
-        For Each pair In {(SuggestionPictureBox, SuggestionLabel), (BugReportPictureBox, BugReportLabel), (QuestionPictureBox, QuestionLabel), (OthersPictureBox, OthersLabel)}
-            pair.Item2.ForeColor = If(pair.Item1.Selected, selectedForeColor, normalForeColor)
+        For Each pair In CategoryOptions()
+            pair.Box.Selected = pair.Box Is sender
+            pair.Label.ForeColor = If(pair.Box.Selected, selectedForeColor, normalForeColor)
         Next
     End Sub
 
@@ -59,10 +64,10 @@ Partial Friend Class FeedbackForm
     ''' </summary>
     Private Sub SendButton_Click(sender As Object, e As EventArgs) Handles SendButton.Click
         If SubmitWorker.IsBusy Then Return
-        Dim selected = {(SuggestionPictureBox, SuggestionLabel), (BugReportPictureBox, BugReportLabel), (QuestionPictureBox, QuestionLabel), (OthersPictureBox, OthersLabel)}.FirstOrDefault(Function(pair) pair.Item1.Selected)
+        Dim selected = CategoryOptions().FirstOrDefault(Function(pair) pair.Box.Selected)
         ProgressPictureBox.Visible = True
         SubmitWorker.RunWorkerAsync(New FeedbackReport With {
-            .Message = FeedbackTextBox.Text, .Email = EmailTextBox.Text, .Category = selected.Item2?.Text, .Version = AssemblyVersion?.ToString(),
+            .Message = FeedbackTextBox.Text, .Email = EmailTextBox.Text, .Category = selected.Label?.Text, .Version = AssemblyVersion?.ToString(),
             .OperatingSystem = ActiveContext?.OperatingSystem, .Language = ActiveContext?.Language})
     End Sub
 

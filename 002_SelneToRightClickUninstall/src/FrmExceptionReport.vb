@@ -1,8 +1,9 @@
 ' Code-behind for the exception report dialog. Its Load handler sets the window icon from the
 ' running executable, assigns BtnExit_Click to the base form's OnCloseClick delegate and
 ' FrmExceptionReport_ThemeChanged to OnThemeChanged, and then calls Show. BtnExit_Click ends the
-' program through ExitApp, BtnSend_Click sends the report, BtnContinue_Click closes the report alone, BtnRestart_Click starts the
-' program again, and ChkDetails shows the exception text while it is checked.
+' program through ExitApp, BtnSend_Click sends the report, BtnContinue_Click closes the report
+' alone, BtnRestart_Click starts the program again, and ChkDetails shows the exception text while it
+' is checked.
 Imports SelneTo.RightClickUninstall.My.Resources
 Partial Friend Class FrmExceptionReport
 
