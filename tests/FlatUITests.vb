@@ -53,8 +53,10 @@ Public Class FlatUITests
             bar.Maximum = 30
             Assert.Equal(29, bar.Minimum)
             Assert.Equal(30, bar.Maximum)
+            Assert.Equal(30, bar.Value)
             bar.Minimum = 150
             Assert.Equal(151, bar.Maximum)
+            Assert.Equal(150, bar.Value)
             Assert.Throws(Of ArgumentOutOfRangeException)(Sub() bar.Maximum = -1)
             Assert.Throws(Of ArgumentOutOfRangeException)(Sub() bar.Minimum = -1)
         End Using
@@ -64,7 +66,7 @@ Public Class FlatUITests
     Public Sub ToggleSwitchFlipsOnClickAndShowsItsStateText()
         Using toggle As New ClickableToggle
             Dim changes = 0
-            AddHandler toggle.ToggledChanged, Sub() changes += 1
+            AddHandler toggle.ToggledChanged, Sub(sender, e) If sender Is toggle AndAlso e IsNot Nothing Then changes += 1
             Assert.False(toggle.Toggled)
             toggle.Click()
             Assert.True(toggle.Toggled)

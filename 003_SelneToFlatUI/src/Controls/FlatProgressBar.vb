@@ -3,7 +3,7 @@
 ' options, and a Style that chooses block fill or a marquee paced by a timer. Appearance setters
 ' store the new value and call Invalidate, so the change shows on the next paint. Value instead
 ' repaints at once with Refresh and then raises ValueChanged. Maximum and Minimum keep the pair
-' ordered by moving the other bound whenever a new bound would cross it.
+' ordered by moving the other bound whenever a new bound would cross it, and keep Value between.
 Imports System.ComponentModel
 Imports System.ComponentModel.Design
 Imports System.Drawing.Drawing2D
@@ -122,15 +122,17 @@ Partial Public Class FlatProgressBar
             Select Case value
                 Case < 0
                     Throw New ArgumentOutOfRangeException("Maximum", $"'{value}' is not a valid value for 'Maximum'." & vbNewLine & "'Maximum' must be greater than Minimum.")
-                ' A Maximum below the current Minimum pulls Minimum to one less. With Minimum 50,
-                ' setting Maximum to 30 gives Minimum 29 and Maximum 30. A value equal to Minimum
-                ' falls through to Case Else, so the two bounds may be equal.
+                ' A Maximum below the current Minimum pulls Minimum to one less, but not below zero.
+                ' With Minimum 50, setting Maximum to 30 gives Minimum 29 and Maximum 30. A value
+                ' equal to Minimum falls through to Case Else, so the two bounds may be equal.
                 Case < _Minimum
-                    _Minimum = value - 1
+                    _Minimum = Math.Max(value - 1, 0)
                     _Maximum = value
                 Case Else
                     _Maximum = value
             End Select
+            ' A Value above the new Maximum is brought down to it.
+            _Value = Math.Min(_Value, _Maximum)
             ' Invalidate only queues a paint, unlike the immediate Refresh in the Value setter.
             Invalidate()
         End Set
@@ -160,6 +162,8 @@ Partial Public Class FlatProgressBar
                 Case Else
                     _Minimum = value
             End Select
+            ' A Value below the new Minimum is brought up to it.
+            _Value = Math.Max(_Value, _Minimum)
             Invalidate()
         End Set
     End Property

@@ -3,8 +3,8 @@
 ' states. Appearance is kept in per-state color fields for the switch, its back and its border
 ' across the normal, hover, toggled and disabled states, plus forecolors and a focus-cue color.
 ' Each sits behind a setter that stores the value and calls Invalidate only when it changes.
-' Toggled is the exception: its setter always stores, invalidates, raises ToggledChanged and then
-' runs OnToggledOn or OnToggledOff, in that order. DefaultProperty and DefaultEvent make Toggled
+' Toggled is the exception: its setter always stores, invalidates, raises ToggledChanged if the
+' state changed and then runs OnToggledOn or OnToggledOff, in that order. DefaultProperty and DefaultEvent make Toggled
 ' and ToggledChanged the member the designer selects and the event it wires by default, and the
 ' ReadOnly pen, brush and switch-geometry fields can only be assigned during construction.
 Imports System.ComponentModel
@@ -672,18 +672,17 @@ Namespace Controls
 
             Set(ByVal value As Boolean)
 
-                ' No equality check comes first, unlike in the other setters. Assigning False to a
-                ' switch that is already off still repaints, raises ToggledChanged and runs
-                ' OnToggledOff.
+                ' ToggledChanged is raised only when the state changes. Assigning False to a switch
+                ' that is already off still repaints and runs OnToggledOff, which sets its text.
+                Dim changed As Boolean = (value <> toggledValue)
                 toggledValue = value
                 ' Invalidate only queues a paint. ToggledChanged handlers and the OnToggled
                 ' methods therefore run before the switch is redrawn in its new state, unless one
                 ' of them forces a paint.
                 Invalidate()
-                ' The event is raised with Nothing for both sender and e, so handlers cannot use
-                ' sender to reach the switch. It fires after toggledValue is stored, so reading
-                ' Toggled inside a handler returns the new value.
-                RaiseEvent ToggledChanged(Nothing, Nothing)
+                ' The event fires after toggledValue is stored, so reading Toggled inside a handler
+                ' returns the new value.
+                If changed Then RaiseEvent ToggledChanged(Me, EventArgs.Empty)
 
                 ' A True value selects OnToggledOn and False selects OnToggledOff. Both run after
                 ' every ToggledChanged handler has returned.
