@@ -4,9 +4,10 @@
 ' across the normal, hover, toggled and disabled states, plus forecolors and a focus-cue color.
 ' Each sits behind a setter that stores the value and calls Invalidate only when it changes.
 ' Toggled is the exception: its setter always stores, invalidates, raises ToggledChanged if the
-' state changed and then runs OnToggledOn or OnToggledOff, in that order. DefaultProperty and DefaultEvent make Toggled
-' and ToggledChanged the member the designer selects and the event it wires by default, and the
-' ReadOnly pen, brush and switch-geometry fields can only be assigned during construction.
+' state changed and then runs OnToggledOn or OnToggledOff, in that order. DefaultProperty and
+' DefaultEvent make Toggled and ToggledChanged the member the designer selects and the event it
+' wires by default, and the ReadOnly pen, brush and switch-geometry fields can only be assigned
+' during construction.
 Imports System.ComponentModel
 Imports System.ComponentModel.Design
 Imports SelneTo.FlatUI.Controls
