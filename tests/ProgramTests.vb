@@ -137,7 +137,7 @@ Public Class ProgramTests
             Using report As New FrmExceptionReport(New InvalidOperationException("Sent by the button"))
                 report.Show()
                 report.BtnSend.PerformClick()
-                Assert.Equal(TextResources.ThankYouMessage, report.LblMsg.Text)
+                Assert.Equal(TextResources.BugReportSentMessage, report.LblMsg.Text)
             End Using
             Assert.Contains("Sent by the button", IO.File.ReadAllText(IO.Directory.GetFiles(reports).Single()))
 

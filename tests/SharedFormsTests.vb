@@ -13,7 +13,7 @@ Public Class SharedFormsTests
                 Dim form = Assert.IsType(Of FeedbackForm)(f)
                 Assert.NotNull(form.SuggestionPictureBox.Image)
                 Assert.NotNull(form.BugReportPictureBox.Image)
-                Assert.Equal(TextResources.SuggestionTitle, form.SuggestionLabel.Text)
+                Assert.Equal(TextResources.NeedHelpOnSomethingText, form.SuggestionLabel.Text)
             End Sub)
             Assert.NotNull(feedback)
         End Using
@@ -70,7 +70,7 @@ Public Class SharedFormsTests
                 Dim send = Sub() AnswerModal(Sub() form.SendButton.PerformClick(), Sub(box) said = MessageText(box))
 
                 send()
-                Assert.Equal(TextResources.ThankYouMessage, said)
+                Assert.Equal(TextResources.BugReportSentMessage, said)
                 Dim report = IO.File.ReadAllText(IO.Directory.GetFiles(reports).Single())
                 For Each part In {"The list is empty", "user@example.org", form.BugReportLabel.Text, "1.0.0", Environment.OSVersion.VersionString, IO.Path.GetFileName(file), "attached content"}
                     Assert.Contains(part, report)

@@ -31,7 +31,7 @@ Partial Class ErrorReportForm
         Me.HeaderPanel.Controls.Add(Me.HeaderLabel)
         Me.HeaderPanel.Dock = System.Windows.Forms.DockStyle.Top
         Me.HeaderPanel.Size = New System.Drawing.Size(480, 56)
-        Me.HeaderPicture.Image = ImageResources.LogoImage
+        Me.HeaderPicture.Image = ImageResources.HelpImage
         Me.HeaderPicture.Location = New System.Drawing.Point(12, 12)
         Me.HeaderPicture.Size = New System.Drawing.Size(32, 32)
         Me.HeaderLabel.Location = New System.Drawing.Point(52, 12)
@@ -47,7 +47,7 @@ Partial Class ErrorReportForm
         Me.MessageLabel.Dock = System.Windows.Forms.DockStyle.Top
         Me.MessageLabel.Size = New System.Drawing.Size(480, 40)
         Me.DetailsCheckBox.Dock = System.Windows.Forms.DockStyle.Top
-        Me.DetailsCheckBox.Text = TextResources.ThankYouMessage
+        Me.DetailsCheckBox.Text = TextResources.BugReportSentMessage
         Me.ExceptionTextBox.Dock = System.Windows.Forms.DockStyle.Fill
         Me.ExceptionTextBox.Multiline = True
         Me.ExceptionTextBox.ReadOnly = True
@@ -62,11 +62,11 @@ Partial Class ErrorReportForm
         Me.ContinueButton.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.ContinueButton.Location = New System.Drawing.Point(262, 10)
         Me.ContinueButton.Size = New System.Drawing.Size(100, 28)
-        Me.ContinueButton.Text = TextResources.SubmitButtonText
+        Me.ContinueButton.Text = TextResources.CancelWithoutReportingQuestion
         Me.ExitButton.DialogResult = System.Windows.Forms.DialogResult.Abort
         Me.ExitButton.Location = New System.Drawing.Point(368, 10)
         Me.ExitButton.Size = New System.Drawing.Size(100, 28)
-        Me.ExitButton.Text = TextResources.SuccessMessage
+        Me.ExitButton.Text = TextResources.DeviceInfoTermsText
         '
         'ErrorReportForm
         '
@@ -76,7 +76,7 @@ Partial Class ErrorReportForm
         Me.Controls.Add(Me.HeaderPanel)
         Me.Icon = ImageResources.AppIcon
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = TextResources.FormTitle
+        Me.Text = TextResources.CommunityTicketText
         Me.ResumeLayout(False)
 
     End Sub

@@ -134,7 +134,7 @@ Friend Class FeedbackReport
             If attachedFilePath IsNot Nothing Then content.Add(New Net.Http.ByteArrayContent(IO.File.ReadAllBytes(attachedFilePath)), "attachment", IO.Path.GetFileName(attachedFilePath))
             Try
                 Using response = client.PostAsync(url, content).GetAwaiter().GetResult()
-                    Return If(response.IsSuccessStatusCode, TextResources.ThankYouMessage, TextResources.ServerOfflineMessage)
+                    Return If(response.IsSuccessStatusCode, TextResources.BugReportSentMessage, TextResources.ServerOfflineMessage)
                 End Using
             Catch ex As Net.Http.HttpRequestException
                 Return TextResources.NetworkErrorMessage

@@ -51,7 +51,7 @@ Friend Module ImageResources
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property SendImage() As System.Drawing.Bitmap
+    Friend ReadOnly Property BugReportImage() As System.Drawing.Bitmap
         Get
             Dim obj As Object = ImageResourceManager.GetObject("bug_report", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
@@ -61,7 +61,7 @@ Friend Module ImageResources
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property LogoImage() As System.Drawing.Bitmap
+    Friend ReadOnly Property HelpImage() As System.Drawing.Bitmap
         Get
             Dim obj As Object = ImageResourceManager.GetObject("help", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
@@ -71,7 +71,7 @@ Friend Module ImageResources
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property ProgressImage() As System.Drawing.Bitmap
+    Friend ReadOnly Property LightbulbImage() As System.Drawing.Bitmap
         Get
             Dim obj As Object = ImageResourceManager.GetObject("lightbulb", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
@@ -81,7 +81,7 @@ Friend Module ImageResources
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap similar to (Bitmap).
     '''</summary>
-    Friend ReadOnly Property SuggestionImage() As System.Drawing.Bitmap
+    Friend ReadOnly Property LoaderImage() As System.Drawing.Bitmap
         Get
             Dim obj As Object = ImageResourceManager.GetObject("loader", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
@@ -91,7 +91,7 @@ Friend Module ImageResources
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property BugReportImage() As System.Drawing.Bitmap
+    Friend ReadOnly Property OtherImage() As System.Drawing.Bitmap
         Get
             Dim obj As Object = ImageResourceManager.GetObject("other", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
@@ -101,7 +101,7 @@ Friend Module ImageResources
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property QuestionImage() As System.Drawing.Bitmap
+    Friend ReadOnly Property PrivacyPolicyImage() As System.Drawing.Bitmap
         Get
             Dim obj As Object = ImageResourceManager.GetObject("privacy_policy", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
@@ -111,7 +111,7 @@ Friend Module ImageResources
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property OthersImage() As System.Drawing.Bitmap
+    Friend ReadOnly Property QuestionImage() As System.Drawing.Bitmap
         Get
             Dim obj As Object = ImageResourceManager.GetObject("question", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
@@ -121,7 +121,7 @@ Friend Module ImageResources
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property AttachImage() As System.Drawing.Bitmap
+    Friend ReadOnly Property SupportImage() As System.Drawing.Bitmap
         Get
             Dim obj As Object = ImageResourceManager.GetObject("support", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
@@ -131,7 +131,7 @@ Friend Module ImageResources
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property RemoveImage() As System.Drawing.Bitmap
+    Friend ReadOnly Property SuggestionImage() As System.Drawing.Bitmap
         Get
             Dim obj As Object = ImageResourceManager.GetObject("suggestion", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
@@ -141,7 +141,7 @@ Friend Module ImageResources
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property PrivacyImage() As System.Drawing.Bitmap
+    Friend ReadOnly Property TermsAndConditionsImage() As System.Drawing.Bitmap
         Get
             Dim obj As Object = ImageResourceManager.GetObject("terms_and_conditions", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
@@ -151,7 +151,7 @@ Friend Module ImageResources
     '''<summary>
     '''  Looks up a localized resource of type System.IO.UnmanagedMemoryStream similar to System.IO.MemoryStream.
     '''</summary>
-    Friend ReadOnly Property EmbeddedDataStream() As System.IO.UnmanagedMemoryStream
+    Friend ReadOnly Property ToastDisappearSound() As System.IO.UnmanagedMemoryStream
         Get
             Return ImageResourceManager.GetStream("ToastDisappear", resourceCulture)
         End Get

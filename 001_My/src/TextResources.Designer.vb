@@ -40,7 +40,7 @@ Friend Class TextResources
     '''<summary>
     '''  Looks up a localized string similar to Are you sure you want to cancel sending notifications without reporting?.
     '''</summary>
-    Friend Shared ReadOnly Property SubmitButtonText() As String
+    Friend Shared ReadOnly Property CancelWithoutReportingQuestion() As String
         Get
             Return ResourceManager.GetString("Are you sure you want to cancel sending notifications without reporting?", resourceCulture)
         End Get
@@ -50,7 +50,7 @@ Friend Class TextResources
     '''  Looks up a localized string similar to A special feedback ticket system designed for Community user.
     '''A moderator will reply your query right away..
     '''</summary>
-    Friend Shared ReadOnly Property FormTitle() As String
+    Friend Shared ReadOnly Property CommunityTicketText() As String
         Get
             Return ResourceManager.GetString("A special feedback ticket system designed for Community user."&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"A moderator will reply your query right away.",  _
                     resourceCulture)
@@ -61,7 +61,7 @@ Friend Class TextResources
     '''  Looks up a localized string similar to Refunds, Disputes, Purchases, Activations, etc.
     '''The support ticket system designed for Supporter to help the community..
     '''</summary>
-    Friend Shared ReadOnly Property BugReportTitle() As String
+    Friend Shared ReadOnly Property SupportTicketText() As String
         Get
             Return ResourceManager.GetString("Refunds, Disputes, Purchases, Activations, etc."&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"The support ticket system designed for Supporter to help the community.",  _
                     resourceCulture)
@@ -71,7 +71,7 @@ Friend Class TextResources
     '''<summary>
     '''  Looks up a localized string similar to Need Help on something?.
     '''</summary>
-    Friend Shared ReadOnly Property SuggestionTitle() As String
+    Friend Shared ReadOnly Property NeedHelpOnSomethingText() As String
         Get
             Return ResourceManager.GetString("Need Help on something?", resourceCulture)
         End Get
@@ -80,7 +80,7 @@ Friend Class TextResources
     '''<summary>
     '''  Looks up a localized string similar to Need help with your purchase?.
     '''</summary>
-    Friend Shared ReadOnly Property QuestionTitle() As String
+    Friend Shared ReadOnly Property PurchaseHelpText() As String
         Get
             Return ResourceManager.GetString("Need help with your purchase?", resourceCulture)
         End Get
@@ -89,7 +89,7 @@ Friend Class TextResources
     '''<summary>
     '''  Looks up a localized string similar to Need Help?.
     '''</summary>
-    Friend Shared ReadOnly Property OthersTitle() As String
+    Friend Shared ReadOnly Property NeedHelpText() As String
         Get
             Return ResourceManager.GetString("Need Help?", resourceCulture)
         End Get
@@ -98,7 +98,7 @@ Friend Class TextResources
     '''<summary>
     '''  Looks up a localized string similar to Not interested.
     '''</summary>
-    Friend Shared ReadOnly Property AttachFileText() As String
+    Friend Shared ReadOnly Property NotInterestedText() As String
         Get
             Return ResourceManager.GetString("Not interested", resourceCulture)
         End Get
@@ -107,7 +107,7 @@ Friend Class TextResources
     '''<summary>
     '''  Looks up a localized string similar to Did not find your answer?.
     '''</summary>
-    Friend Shared ReadOnly Property RemoveFileText() As String
+    Friend Shared ReadOnly Property AnswerNotFoundText() As String
         Get
             Return ResourceManager.GetString("Did not find your answer?", resourceCulture)
         End Get
@@ -125,7 +125,7 @@ Friend Class TextResources
     '''<summary>
     '''  Looks up a localized string similar to Any questions?.
     '''</summary>
-    Friend Shared ReadOnly Property ScreenshotText() As String
+    Friend Shared ReadOnly Property AnyQuestionsText() As String
         Get
             Return ResourceManager.GetString("Any questions?", resourceCulture)
         End Get
@@ -137,7 +137,7 @@ Friend Class TextResources
     '''Please read the terms very carefully.
     '''The device information includes OS version, processor, RAM, Drivers information..
     '''</summary>
-    Friend Shared ReadOnly Property SuccessMessage() As String
+    Friend Shared ReadOnly Property DeviceInfoTermsText() As String
         Get
             Return ResourceManager.GetString("If you agree with the following licensing terms."&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"You agree to "& _
                     "share your device information to the QUAVEREL team while using."&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"Please read the terms ve"& _
@@ -167,7 +167,7 @@ Friend Class TextResources
     '''  Looks up a localized string similar to Shared email address (this is optional).
     '''(You can use this email address for the next time you report another issue).
     '''</summary>
-    Friend Shared ReadOnly Property EmptyFieldMessage() As String
+    Friend Shared ReadOnly Property EmailAddressHint() As String
         Get
             Return ResourceManager.GetString("Shared email address (this is optional)."&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"(You can use this email address fo"& _
                     "r the next time you report another issue).", resourceCulture)
@@ -177,7 +177,7 @@ Friend Class TextResources
     '''<summary>
     '''  Looks up a localized string similar to Sent. Thanks for your suggestion..
     '''</summary>
-    Friend Shared ReadOnly Property InvalidEmailMessage() As String
+    Friend Shared ReadOnly Property SuggestionSentMessage() As String
         Get
             Return ResourceManager.GetString("Sent. Thanks for your suggestion.", resourceCulture)
         End Get
@@ -186,7 +186,7 @@ Friend Class TextResources
     '''<summary>
     '''  Looks up a localized string similar to Sent. Thank you for using our product..
     '''</summary>
-    Friend Shared ReadOnly Property AttachSizeMessage() As String
+    Friend Shared ReadOnly Property ThanksForUsingMessage() As String
         Get
             Return ResourceManager.GetString("Sent. Thank you for using our product.", resourceCulture)
         End Get
@@ -195,7 +195,7 @@ Friend Class TextResources
     '''<summary>
     '''  Looks up a localized string similar to Sent. Thanks for bringing up this bug..
     '''</summary>
-    Friend Shared ReadOnly Property ThankYouMessage() As String
+    Friend Shared ReadOnly Property BugReportSentMessage() As String
         Get
             Return ResourceManager.GetString("Sent. Thanks for bringing up this bug.", resourceCulture)
         End Get
@@ -204,7 +204,7 @@ Friend Class TextResources
     '''<summary>
     '''  Looks up a localized string similar to Sent. Thanks for your feedback..
     '''</summary>
-    Friend Shared ReadOnly Property CategoryLabelText() As String
+    Friend Shared ReadOnly Property FeedbackSentMessage() As String
         Get
             Return ResourceManager.GetString("Sent. Thanks for your feedback.", resourceCulture)
         End Get
@@ -213,7 +213,7 @@ Friend Class TextResources
     '''<summary>
     '''  Looks up a localized string similar to Sending report... Please don&apos;t close this notification, wait for a while, then you can close this notification when status has changed to sent..
     '''</summary>
-    Friend Shared ReadOnly Property OthersLabelText() As String
+    Friend Shared ReadOnly Property SendingReportMessage() As String
         Get
             Return ResourceManager.GetString("Sending report... Please don't close this notification, wait for a while, then you can close this "& _
                     "notification when status has changed to sent.", resourceCulture)
@@ -223,7 +223,7 @@ Friend Class TextResources
     '''<summary>
     '''  Looks up a localized string similar to Sending..
     '''</summary>
-    Friend Shared ReadOnly Property QuestionLabelText() As String
+    Friend Shared ReadOnly Property SendingText() As String
         Get
             Return ResourceManager.GetString("Sending.", resourceCulture)
         End Get
@@ -232,7 +232,7 @@ Friend Class TextResources
     '''<summary>
     '''  Looks up a localized string similar to Something went wrong. please try again later..
     '''</summary>
-    Friend Shared ReadOnly Property PrivacyLinkText() As String
+    Friend Shared ReadOnly Property SomethingWentWrongMessage() As String
         Get
             Return ResourceManager.GetString("Something went wrong. please try again later.", resourceCulture)
         End Get
@@ -241,7 +241,7 @@ Friend Class TextResources
     '''<summary>
     '''  Looks up a localized string similar to Would you like to send more details about the issue? (optional).
     '''</summary>
-    Friend Shared ReadOnly Property ConfirmText() As String
+    Friend Shared ReadOnly Property MoreDetailsQuestion() As String
         Get
             Return ResourceManager.GetString("Would you like to send more details about the issue? (optional).", resourceCulture)
         End Get
