@@ -8,7 +8,7 @@ Imports Microsoft.Win32
 Imports Microsoft.Win32.TaskScheduler
 
 Imports SelneTo.FlatUI
-Imports SelneTo.FlatUI.Theming
+Imports SelneTo.FlatUI.Theme
 
 Friend Class FrmMain
     Implements IMainForm

@@ -19,7 +19,7 @@ Partial Class FrmUninstallProgram
         Me.LblPublisher = New Label()
         Me.LblInstallSize = New Label()
         Me.LblInstallDate = New Label()
-        Me.LblInstallLocaion = New Label()
+        Me.LblInstallLocation = New Label()
         Me.LnkInstallLocation = New FlatUI.Controls.FlatLinkLabel()
         Me.LblConfirmUninstall = New Label()
         Me.BtnDonate = New FlatUI.Controls.FlatButton()
@@ -58,12 +58,12 @@ Partial Class FrmUninstallProgram
         Me.LblInstallDate.Size = New System.Drawing.Size(336, 18)
         Me.Controls.Add(Me.LblInstallDate)
         '
-        'LblInstallLocaion
+        'LblInstallLocation
         '
-        Me.LblInstallLocaion.Location = New System.Drawing.Point(52, 96)
-        Me.LblInstallLocaion.Size = New System.Drawing.Size(100, 18)
-        Me.LblInstallLocaion.Text = "Location:"
-        Me.Controls.Add(Me.LblInstallLocaion)
+        Me.LblInstallLocation.Location = New System.Drawing.Point(52, 96)
+        Me.LblInstallLocation.Size = New System.Drawing.Size(100, 18)
+        Me.LblInstallLocation.Text = "Location:"
+        Me.Controls.Add(Me.LblInstallLocation)
         '
         'LnkInstallLocation
         '
@@ -123,7 +123,7 @@ Partial Class FrmUninstallProgram
     Friend WithEvents LblInstallDate As Label
     Friend WithEvents LblConfirmUninstall As Label
     Friend WithEvents LblPublisher As Label
-    Friend WithEvents LblInstallLocaion As Label
+    Friend WithEvents LblInstallLocation As Label
     Friend WithEvents LnkInstallLocation As FlatUI.Controls.FlatLinkLabel
     Friend WithEvents BtnDonate As FlatUI.Controls.FlatButton
 End Class

@@ -11,13 +11,13 @@ Friend Class FrmUninstallProgram
     ''' Read once at construction from the process working directory.
     ''' </summary>
     Private ReadOnly _targetAppPath As String = System.IO.Directory.GetCurrentDirectory
-    Private ReadOnly _shortcutPath As String
+    Private ReadOnly _installLocation As String
 #End Region
 
 	Public Sub New(app As IApplication)
 		InitializeComponent()
 		_app = app
-		_shortcutPath = app.InstallLocation
+		_installLocation = app.InstallLocation
 		PicDisplayIcon.Image = app.DisplayIcon
 		LblDisplayName.Text = app.DisplayName
 		LblPublisher.Text = app.Publisher
@@ -31,15 +31,14 @@ Friend Class FrmUninstallProgram
 	End Sub
 
     Private Sub OpenInstallLocation(sender As Object, e As EventArgs) Handles LnkInstallLocation.LinkClicked
-		Dim folder_path As String = Me._shortcutPath
 		'Check requirements
-		If String.IsNullOrEmpty(folder_path) = True OrElse IO.Directory.Exists(folder_path) = False Then
+		If String.IsNullOrEmpty(_installLocation) = True OrElse IO.Directory.Exists(_installLocation) = False Then
 			' Empty or missing folders stop here, so the shell is never asked to open them.
 			Quaretra.MsgBox.Error("The location could not be opened because the folder cannot be found.")
 			Return
 		End If
 		'Open if requirements are met
-		Process.Start(New ProcessStartInfo(folder_path) With {.UseShellExecute = True})
+		Process.Start(New ProcessStartInfo(_installLocation) With {.UseShellExecute = True})
 	End Sub
 	Private Sub BtnUninstall_Click(sender As Object, e As EventArgs) Handles BtnUninstall.Click
 		If New Configuration.AppConfiguration().ConfirmUninstall AndAlso

@@ -12,7 +12,7 @@ Namespace Programs
         ''' </summary>
         Friend Function ScanPrograms(Optional progress As Action(Of Integer) = Nothing) As Integer
             _programsCount = 0
-            _programIndex = 0
+            _savedProgramsCount = 0
             Dim roots As New List(Of RegistryKey)
             For Each hive In {Registry.CurrentUser, Registry.LocalMachine}
                 Dim root = hive.OpenSubKey(UNINSTALL_REG_KEY)
@@ -25,7 +25,7 @@ Namespace Programs
                         Using key = root.OpenSubKey(name)
                             Dim program = ReadProgram(key, name)
                             Dim errInfo As Exception = Nothing
-                            If program IsNot Nothing AndAlso program.Save(con, errInfo) Then _programIndex += 1
+                            If program IsNot Nothing AndAlso program.Save(con, errInfo) Then _savedProgramsCount += 1
                         End Using
                         read += 1
                         progress?.Invoke(read * 100 \ Math.Max(1, _programsCount))
@@ -33,7 +33,7 @@ Namespace Programs
                     root.Dispose()
                 Next
             End Using
-            Return _programIndex
+            Return _savedProgramsCount
         End Function
 
         ''' <summary>

@@ -31,7 +31,7 @@ Namespace Programs
         ''' <summary>
         ''' Total programs registered in the Database
         ''' </summary>
-        Private _programIndex As Integer
+        Private _savedProgramsCount As Integer
 
 #End Region
 
