@@ -276,24 +276,24 @@ Partial Public Class FlatForm
     Public Property MaximizeButtonEnabled As Boolean
 
     ''' <summary>
-    ''' The string "2" is converted to FormEffect, so the designer default here is Fade.
+    ''' The designer default here is Fade.
     ''' </summary>
     <Category("FlatForm")>
     <Description("Form opening effect.")>
-    <DefaultValue(GetType(FlatForm.FormEffect), "2")>
+    <DefaultValue(GetType(FlatForm.FormEffect), "Fade")>
     Public Property OpenEffect As FormEffect
 
     <Category("FlatForm")>
     <Description("Form closing effect")>
-    <DefaultValue(GetType(FlatForm.FormEffect), "2")>
+    <DefaultValue(GetType(FlatForm.FormEffect), "Fade")>
     Public Property CloseEffect As FormEffect
 
     ''' <summary>
-    ''' "5" maps to FormLocation.Default.
+    ''' The designer default is FormLocation.Default.
     ''' </summary>
     <Category("FlatForm")>
     <Description("Form startup location.")>
-    <DefaultValue(GetType(FlatForm.FormLocation), "5")>
+    <DefaultValue(GetType(FlatForm.FormLocation), "Default")>
     Public Property StartupLocation As FormLocation
 
     ''' <summary>

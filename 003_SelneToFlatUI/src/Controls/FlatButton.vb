@@ -82,12 +82,11 @@ Partial Public Class FlatButton : Inherits Button : Implements IFlatControl
     Public Property CheckOnClick As Boolean
 
     ''' <summary>
-    ''' The string "3" goes through the enum's type converter, so the default is tied to the enum's
-    ''' numeric value rather than to a member name.
+    ''' The member name goes through the enum's type converter to give the default.
     ''' </summary>
     <Category("Appearance")>
     <Description("Specifies whether the image and text are rendered.")>
-    <DefaultValue(GetType(ToolStripItemDisplayStyle), "3")>
+    <DefaultValue(GetType(ToolStripItemDisplayStyle), "ImageAndText")>
     Public Property DisplayStyle As ToolStripItemDisplayStyle
 
     <Category("Appearance")>

@@ -22,9 +22,7 @@ Partial Public Class FlatProgressBar
 #Region " Enums "
 
     ''' <summary>
-    ''' The numbers are fixed because Style's DefaultValue is the string "0", which the designer
-    ''' converts to Blocks; renumbering would change which style counts as the default and is left
-    ''' out of generated code.
+    ''' Style's DefaultValue is Blocks, which the designer leaves out of generated code.
     ''' </summary>
     Public Enum ProgressBarStyle
         Blocks = 0
@@ -32,8 +30,7 @@ Partial Public Class FlatProgressBar
     End Enum
 
     ''' <summary>
-    ''' Normal must stay 0 to match Status's DefaultValue of "0"; Error is bracketed because it is a
-    ''' Visual Basic keyword.
+    ''' Normal is Status's DefaultValue; Error is bracketed because it is a Visual Basic keyword.
     ''' </summary>
     Public Enum ProgressBarStatus
         Normal = 0
@@ -367,7 +364,7 @@ Partial Public Class FlatProgressBar
     ''' </summary>
     <Category("Behavior")>
     <Description("The progress style to use in the Flat ProgressBar control.")>
-    <DefaultValue(GetType(ProgressBarStyle), "0")>
+    <DefaultValue(GetType(ProgressBarStyle), "Blocks")>
     Public Property Style As ProgressBarStyle
         Get
             Return _Style
@@ -385,7 +382,7 @@ Partial Public Class FlatProgressBar
     ''' </summary>
     <Category("Behavior")>
     <Description("The Flat ProgressBar control status.")>
-    <DefaultValue(GetType(ProgressBarStatus), "0")>
+    <DefaultValue(GetType(ProgressBarStatus), "Normal")>
     Public Property Status As ProgressBarStatus
         Get
             Return _Status

@@ -62,8 +62,8 @@ Namespace Controls
         End Enum
 
         ''' <summary>
-        ''' The style and status enums number their members from 0. That lets the DefaultValue
-        ''' strings "0" on Style and Status resolve to Blocks and Normal.
+        ''' The style and status enums number their members from 0; the DefaultValue of Style and
+        ''' Status names Blocks and Normal.
         ''' </summary>
         Public Enum SpinnerStyle As Integer
             Blocks = 0
@@ -122,16 +122,16 @@ Namespace Controls
 
         <Category("Behavior")>
         <Description("The progress style to use in the Flat ProgressSpinner control.")>
-        <DefaultValue(GetType(SpinnerStyle), "0")>
+        <DefaultValue(GetType(SpinnerStyle), "Blocks")>
         Public Property Style As SpinnerStyle
 
         ''' <summary>
-        ''' The string "0" is turned into a SpinnerStatus by the enum's type converter, giving
-        ''' Normal. Warning and Error are the non-default cases that get serialized.
+        ''' The enum's type converter turns the default's name into SpinnerStatus.Normal. Warning and
+        ''' Error are the non-default cases that get serialized.
         ''' </summary>
         <Category("Behavior")>
         <Description("The Flat ProgressSpinner control status.")>
-        <DefaultValue(GetType(SpinnerStatus), "0")>
+        <DefaultValue(GetType(SpinnerStatus), "Normal")>
         Public Property Status As SpinnerStatus
 
         <Localizable(True)>

@@ -135,14 +135,13 @@ Partial Public Class FlatTabControl
     Public Property HoveredTabBorderColor As Color
 
     ''' <summary>
-    ''' The default string 32 converts to ContentAlignment.MiddleCenter, whose enum value is 32. The
-    ''' designer therefore omits this property from generated code while the text stays centred both
-    ''' ways.
+    ''' The default is ContentAlignment.MiddleCenter, so the designer omits this property from
+    ''' generated code while the text stays centred both ways.
     ''' </summary>
     <Localizable(True),
     Category("Behavior"),
     Description("The tab text alignment."),
-    DefaultValue(GetType(ContentAlignment), "32")>
+    DefaultValue(GetType(ContentAlignment), "MiddleCenter")>
     Public Property TextAlign As ContentAlignment
 
     <Localizable(True),

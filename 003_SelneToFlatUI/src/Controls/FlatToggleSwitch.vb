@@ -758,7 +758,7 @@ Namespace Controls
         ''' </summary>
         <Category("Behavior")>
         <Description("The text alignment in the Flat ToggleSwitch control.")>
-        <DefaultValue(GetType(ContentAlignment), "16")>
+        <DefaultValue(GetType(ContentAlignment), "MiddleLeft")>
         <Localizable(True)>
         Public Overloads Property TextAlign As ContentAlignment
 
@@ -768,9 +768,8 @@ Namespace Controls
 
             Set(ByVal value As ContentAlignment)
 
-                ' The value 16 in ContentAlignment is MiddleLeft, so the DefaultValue "16" marks
-                ' MiddleLeft as the default the designer does not serialize. MiddleCenter (32),
-                ' for example, differs and repaints.
+                ' The DefaultValue MiddleLeft is the default the designer does not serialize.
+                ' MiddleCenter, for example, differs and repaints.
                 If (value <> textAlignValue) Then
 
                     textAlignValue = value

@@ -46,13 +46,12 @@ Namespace Controls
         Public Property ToolTipText As String
 
         ''' <summary>
-        ''' The string "3" is converted to ToolStripDropDownDirection.BelowRight, the enum member
-        ''' with that value. The designer only writes this property when another direction is
-        ''' chosen.
+        ''' The default is ToolStripDropDownDirection.BelowRight; the designer only writes this
+        ''' property when another direction is chosen.
         ''' </summary>
         <Category("Behavior")>
         <Description("The direction of the ContextMenuStrip associated with this Flat ToolStripButton.")>
-        <DefaultValue(GetType(ToolStripDropDownDirection), "3")>
+        <DefaultValue(GetType(ToolStripDropDownDirection), "BelowRight")>
         Public Property ContextMenuStripDirection As ToolStripDropDownDirection
 
         <Category("Layout")>

@@ -73,11 +73,11 @@ Partial Public Class FlatToolTip
     Public Property ToolTipTextFont As Font
 
     ''' <summary>
-    ''' The string 16 converts to ContentAlignment.MiddleLeft, whose enum value is 16.
+    ''' The default is ContentAlignment.MiddleLeft.
     ''' </summary>
     <Category("Misc"),
      Description("The ToolTip text alignment."),
-     DefaultValue(GetType(ContentAlignment), "16")>
+     DefaultValue(GetType(ContentAlignment), "MiddleLeft")>
     Public Property ToolTipTextAlign As ContentAlignment
 
     <Category("Appearance"),

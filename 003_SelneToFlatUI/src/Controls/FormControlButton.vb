@@ -50,13 +50,12 @@ Partial Public Class FormControlButton
 	End Enum
 
 	''' <summary>
-	''' The default string 0 converts to the member with value 0, Close, so a Close button is left
-	''' out of designer code. EditorBrowsable(Always) and Browsable(True) keep the property listed
+	''' The default is Close, so a Close button is left out of designer code. EditorBrowsable(Always) and Browsable(True) keep the property listed
 	''' in IntelliSense and the Properties window.
 	''' </summary>
 	<EditorBrowsable(EditorBrowsableState.Always),
 	 Browsable(True),
-	 DefaultValue(GetType(ControlButtonType), "0"),
+	 DefaultValue(GetType(ControlButtonType), "Close"),
 	 Category("Appearance"),
 	 Description("The Control Button type.")>
 	Public Property ButtonType As ControlButtonType
