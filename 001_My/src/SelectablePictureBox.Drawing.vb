@@ -17,9 +17,9 @@ Partial Friend Class SelectablePictureBox
     End Sub
 
     Protected Overrides Sub OnPaint(pe As PaintEventArgs)
-        Dim back As Color = If(_selected, _activeBgColor, If(_mouseOn, _mouseOnBgColor, _inactiveBgColor))
-        Dim border As Color = If(_selected, _activeBorderColor, If(_mouseOn, _mouseOnBorderColor, _inactiveBorderColor))
-        Dim width As Integer = If(_selected, _activeBorderWidth, If(_mouseOn, _mouseOnBorderWidth, _inactiveBorderWidth))
+        Dim back As Color = If(_selected, _selectedBackColor, If(_mouseOn, _hoverBackColor, _normalBackColor))
+        Dim border As Color = If(_selected, _selectedBorderColor, If(_mouseOn, _hoverBorderColor, _normalBorderColor))
+        Dim width As Integer = If(_selected, _selectedBorderWidth, If(_mouseOn, _hoverBorderWidth, _normalBorderWidth))
         pe.Graphics.SmoothingMode = SmoothingMode.AntiAlias
         Dim d As Integer = Math.Max(1, Math.Min(_borderRadius * 2, Math.Min(Width, Height) - 1))
         Using path As New GraphicsPath, brush As New SolidBrush(back), pen As New Pen(border, Math.Max(1, width))

@@ -29,23 +29,23 @@ Friend Class SelectablePictureBox
     Dim _pressed As Boolean = False
 
     'Normal colours
-    Dim _inactiveBgColor As Color = Color.White
-    Dim _inactiveBorderColor As Color = Color.Gainsboro
-    Dim _inactiveBorderWidth As Integer = 1
+    Dim _normalBackColor As Color = Color.White
+    Dim _normalBorderColor As Color = Color.Gainsboro
+    Dim _normalBorderWidth As Integer = 1
 
     '... and selected button colors
-    Dim _activeBgColor As Color = Color.FromName("GradientInactiveCaption")
+    Dim _selectedBackColor As Color = Color.FromName("GradientInactiveCaption")
     ''' <summary>
     ''' FromName resolves a known system colour name, so this value follows the current Windows
     ''' theme rather than a fixed RGB value.
     ''' </summary>
-    Dim _activeBorderColor As Color = Color.FromName("GradientActiveCaption")
-    Dim _activeBorderWidth As Integer = 2
+    Dim _selectedBorderColor As Color = Color.FromName("GradientActiveCaption")
+    Dim _selectedBorderWidth As Integer = 2
 
     'Mouse on color and width
-    Dim _mouseOnBgColor As Color = Color.FromName("GradientInactiveCaption")
-    Dim _mouseOnBorderColor As Color = Color.FromName("GradientActiveCaption")
-    Dim _mouseOnBorderWidth As Integer = 1
+    Dim _hoverBackColor As Color = Color.FromName("GradientInactiveCaption")
+    Dim _hoverBorderColor As Color = Color.FromName("GradientActiveCaption")
+    Dim _hoverBorderWidth As Integer = 1
 #End Region
 
     ''' <summary>
@@ -91,10 +91,10 @@ Friend Class SelectablePictureBox
     <Description("The background color of the PictureBox control in the normal state.")>
     Public Property NormalBackColor() As Color
         Get
-            Return _inactiveBgColor
+            Return _normalBackColor
         End Get
         Set
-            _inactiveBgColor = Value
+            _normalBackColor = Value
             Invalidate()
         End Set
     End Property
@@ -105,10 +105,10 @@ Friend Class SelectablePictureBox
     <Description("The border color of the PictureBox control in the normal state.")>
     Public Property NormalBorderColor() As Color
         Get
-            Return _inactiveBorderColor
+            Return _normalBorderColor
         End Get
         Set
-            _inactiveBorderColor = Value
+            _normalBorderColor = Value
             Invalidate()
         End Set
     End Property
@@ -118,12 +118,12 @@ Friend Class SelectablePictureBox
     <Description("The border width of the PictureBox control in the normal state.")>
     Public Property NormalBorderWidth() As Integer
         Get
-            Return _inactiveBorderWidth
+            Return _normalBorderWidth
         End Get
         Set
             ' Width is taken as given, with no range check, so zero or negative values are stored
             ' as they are.
-            _inactiveBorderWidth = Value
+            _normalBorderWidth = Value
             Invalidate()
         End Set
     End Property
@@ -131,7 +131,7 @@ Friend Class SelectablePictureBox
 
 #Region "Selected color properties"
     ''' <summary>
-    ''' The default string names the same system colour as the _activeBgColor initialiser, so an
+    ''' The default string names the same system colour as the _selectedBackColor initialiser, so an
     ''' unchanged value is not serialized.
     ''' </summary>
     <Localizable(True)>
@@ -140,10 +140,10 @@ Friend Class SelectablePictureBox
     <Description("The background color of the PictureBox control in the selected state.")>
     Public Property SelectedBackColor() As Color
         Get
-            Return _activeBgColor
+            Return _selectedBackColor
         End Get
         Set
-            _activeBgColor = Value
+            _selectedBackColor = Value
             Invalidate()
         End Set
     End Property
@@ -154,10 +154,10 @@ Friend Class SelectablePictureBox
     <Description("The border color of the PictureBox control in the selected state.")>
     Public Property SelectedBorderColor() As Color
         Get
-            Return _activeBorderColor
+            Return _selectedBorderColor
         End Get
         Set
-            _activeBorderColor = Value
+            _selectedBorderColor = Value
             Invalidate()
         End Set
     End Property
@@ -167,10 +167,10 @@ Friend Class SelectablePictureBox
     <Description("The border width of the PictureBox control in the selected state.")>
     Public Property SelectedBorderWidth() As Integer
         Get
-            Return _activeBorderWidth
+            Return _selectedBorderWidth
         End Get
         Set
-            _activeBorderWidth = Value
+            _selectedBorderWidth = Value
             Invalidate()
         End Set
     End Property
@@ -187,10 +187,10 @@ Friend Class SelectablePictureBox
     <Description("The background color of the PictureBox control in the mouse hover state.")>
     Public Property HoverBackColor() As Color
         Get
-            Return _mouseOnBgColor
+            Return _hoverBackColor
         End Get
         Set
-            _mouseOnBgColor = Value
+            _hoverBackColor = Value
             Invalidate()
         End Set
     End Property
@@ -201,10 +201,10 @@ Friend Class SelectablePictureBox
     <Description("The border color of the PictureBox control in the mouse hover state.")>
     Public Property HoverBorderColor() As Color
         Get
-            Return _mouseOnBorderColor
+            Return _hoverBorderColor
         End Get
         Set
-            _mouseOnBorderColor = Value
+            _hoverBorderColor = Value
             Invalidate()
         End Set
     End Property
@@ -214,10 +214,10 @@ Friend Class SelectablePictureBox
     <Description("The border width of the PictureBox control in mouse the hover state.")>
     Public Property HoverBorderWidth() As Integer
         Get
-            Return _mouseOnBorderWidth
+            Return _hoverBorderWidth
         End Get
         Set
-            _mouseOnBorderWidth = Value
+            _hoverBorderWidth = Value
             Invalidate()
         End Set
     End Property
