@@ -131,8 +131,8 @@ Friend Class SelectablePictureBox
 
 #Region "Selected color properties"
     ''' <summary>
-    ''' The default string names the same system colour as the _selectedBackColor initialiser, so an
-    ''' unchanged value is not serialized.
+    ''' The default string names the same system colour as the _selectedBackColor initialiser, so
+    ''' an unchanged value is not serialized.
     ''' </summary>
     <Localizable(True)>
     <DefaultValue(GetType(Color), "GradientInactiveCaption")>

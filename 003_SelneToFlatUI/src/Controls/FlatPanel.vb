@@ -1,10 +1,5 @@
 ' Declares the state and designer settings of the themed FlatPanel over Panel, which exposes
-' ParentTheme to satisfy IFlatControl. The Category, Description, DefaultValue and Localizable
-' attributes drive the Properties window. The designer writes a property into InitializeComponent
-' only when its value differs from its DefaultValue, and Reset restores that value. Localizable
-' values go to the form's resources when the form is localized. DefaultValue assigns nothing, so
-' runtime matches the designer only if a constructor stores the same value. ToolboxBitmap reuses
-' the stock control's toolbox icon.
+' ParentTheme to satisfy IFlatControl; its designer attributes work as FlatListView's do.
 Imports System.ComponentModel
 
 Namespace Controls
