@@ -13,7 +13,7 @@ Public Class SharedFormsTests
                 Dim form = Assert.IsType(Of FeedbackForm)(f)
                 Assert.NotNull(form.SuggestionPictureBox.Image)
                 Assert.NotNull(form.BugReportPictureBox.Image)
-                Assert.Equal(TextResources.NeedHelpOnSomethingText, form.SuggestionLabel.Text)
+                Assert.Equal("Suggestion", form.SuggestionLabel.Text)
             End Sub)
             Assert.NotNull(feedback)
         End Using
@@ -72,7 +72,7 @@ Public Class SharedFormsTests
                 send()
                 Assert.Equal(TextResources.BugReportSentMessage, said)
                 Dim report = IO.File.ReadAllText(IO.Directory.GetFiles(reports).Single())
-                For Each part In {"The list is empty", "user@example.org", form.BugReportLabel.Text, "1.0.0", Environment.OSVersion.VersionString, IO.Path.GetFileName(file), "attached content"}
+                For Each part In {"The list is empty", "user@example.org", "Bug report", "1.0.0", Environment.OSVersion.VersionString, IO.Path.GetFileName(file), "attached content"}
                     Assert.Contains(part, report)
                 Next
 

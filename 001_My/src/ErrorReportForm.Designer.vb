@@ -36,7 +36,7 @@ Partial Class ErrorReportForm
         Me.HeaderPicture.Size = New System.Drawing.Size(32, 32)
         Me.HeaderLabel.Location = New System.Drawing.Point(52, 12)
         Me.HeaderLabel.Size = New System.Drawing.Size(416, 32)
-        Me.HeaderLabel.Text = TextResources.NetworkErrorMessage
+        Me.HeaderLabel.Text = "The program has met an error that it did not expect."
         '
         'MainPanel
         '
@@ -47,7 +47,7 @@ Partial Class ErrorReportForm
         Me.MessageLabel.Dock = System.Windows.Forms.DockStyle.Top
         Me.MessageLabel.Size = New System.Drawing.Size(480, 40)
         Me.DetailsCheckBox.Dock = System.Windows.Forms.DockStyle.Top
-        Me.DetailsCheckBox.Text = TextResources.BugReportSentMessage
+        Me.DetailsCheckBox.Text = "Show details"
         Me.ExceptionTextBox.Dock = System.Windows.Forms.DockStyle.Fill
         Me.ExceptionTextBox.Multiline = True
         Me.ExceptionTextBox.ReadOnly = True
@@ -62,11 +62,11 @@ Partial Class ErrorReportForm
         Me.ContinueButton.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.ContinueButton.Location = New System.Drawing.Point(262, 10)
         Me.ContinueButton.Size = New System.Drawing.Size(100, 28)
-        Me.ContinueButton.Text = TextResources.CancelWithoutReportingQuestion
+        Me.ContinueButton.Text = "Continue"
         Me.ExitButton.DialogResult = System.Windows.Forms.DialogResult.Abort
         Me.ExitButton.Location = New System.Drawing.Point(368, 10)
         Me.ExitButton.Size = New System.Drawing.Size(100, 28)
-        Me.ExitButton.Text = TextResources.DeviceInfoTermsText
+        Me.ExitButton.Text = "Exit"
         '
         'ErrorReportForm
         '
@@ -76,7 +76,7 @@ Partial Class ErrorReportForm
         Me.Controls.Add(Me.HeaderPanel)
         Me.Icon = ImageResources.AppIcon
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = TextResources.CommunityTicketText
+        Me.Text = "Error report"
         Me.ResumeLayout(False)
 
     End Sub

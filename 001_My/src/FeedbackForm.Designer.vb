@@ -72,22 +72,22 @@ Partial Class FeedbackForm
         Me.SuggestionPictureBox.Size = New System.Drawing.Size(48, 48)
         Me.SuggestionPictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
         Me.SuggestionLabel.Size = New System.Drawing.Size(396, 48)
-        Me.SuggestionLabel.Text = TextResources.NeedHelpOnSomethingText
+        Me.SuggestionLabel.Text = "Suggestion"
         Me.BugReportPictureBox.Image = ImageResources.BugReportImage
         Me.BugReportPictureBox.Size = New System.Drawing.Size(48, 48)
         Me.BugReportPictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
         Me.BugReportLabel.Size = New System.Drawing.Size(396, 48)
-        Me.BugReportLabel.Text = TextResources.SupportTicketText
+        Me.BugReportLabel.Text = "Bug report"
         Me.QuestionPictureBox.Image = ImageResources.QuestionImage
         Me.QuestionPictureBox.Size = New System.Drawing.Size(48, 48)
         Me.QuestionPictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
         Me.QuestionLabel.Size = New System.Drawing.Size(396, 48)
-        Me.QuestionLabel.Text = TextResources.PurchaseHelpText
+        Me.QuestionLabel.Text = "Question"
         Me.OthersPictureBox.Image = ImageResources.OtherImage
         Me.OthersPictureBox.Size = New System.Drawing.Size(48, 48)
         Me.OthersPictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
         Me.OthersLabel.Size = New System.Drawing.Size(396, 48)
-        Me.OthersLabel.Text = TextResources.NeedHelpText
+        Me.OthersLabel.Text = "Others"
         '
         'FeedbackTextBox
         '
@@ -105,7 +105,7 @@ Partial Class FeedbackForm
         '
         Me.ScreenshotLinkLabel.Location = New System.Drawing.Point(12, 380)
         Me.ScreenshotLinkLabel.Size = New System.Drawing.Size(456, 20)
-        Me.ScreenshotLinkLabel.Text = TextResources.AnyQuestionsText
+        Me.ScreenshotLinkLabel.Text = "Attach a screenshot"
         '
         'AttachedFilePanel
         '
@@ -116,12 +116,12 @@ Partial Class FeedbackForm
         Me.AttachedFilePanel.Size = New System.Drawing.Size(456, 24)
         Me.AttachFileLink.Location = New System.Drawing.Point(0, 2)
         Me.AttachFileLink.Size = New System.Drawing.Size(120, 20)
-        Me.AttachFileLink.Text = TextResources.NotInterestedText
+        Me.AttachFileLink.Text = "Attach a file"
         Me.AttachedFileNameLabel.Location = New System.Drawing.Point(124, 2)
         Me.AttachedFileNameLabel.Size = New System.Drawing.Size(172, 20)
         Me.RemoveAttachedFileLink.Location = New System.Drawing.Point(300, 2)
         Me.RemoveAttachedFileLink.Size = New System.Drawing.Size(156, 20)
-        Me.RemoveAttachedFileLink.Text = TextResources.AnswerNotFoundText
+        Me.RemoveAttachedFileLink.Text = "Remove"
         Me.RemoveAttachedFileLink.Visible = False
         '
         'MainPanel
@@ -144,7 +144,7 @@ Partial Class FeedbackForm
         Me.BottomPanel.Size = New System.Drawing.Size(480, 112)
         Me.PrivacyPolicyLink.Location = New System.Drawing.Point(12, 12)
         Me.PrivacyPolicyLink.Size = New System.Drawing.Size(280, 20)
-        Me.PrivacyPolicyLink.Text = TextResources.SomethingWentWrongMessage
+        Me.PrivacyPolicyLink.Text = "Privacy policy"
         Me.ProgressPictureBox.Image = ImageResources.LoaderImage
         Me.ProgressPictureBox.Location = New System.Drawing.Point(444, 8)
         Me.ProgressPictureBox.Size = New System.Drawing.Size(24, 24)
@@ -155,11 +155,11 @@ Partial Class FeedbackForm
         Me.SendButton.Image = ImageResources.BugReportImage
         Me.SendButton.Location = New System.Drawing.Point(12, 74)
         Me.SendButton.Size = New System.Drawing.Size(456, 28)
-        Me.SendButton.Text = TextResources.MoreDetailsQuestion
+        Me.SendButton.Text = "Send"
         Me.CloseButton.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.CloseButton.Location = New System.Drawing.Point(248, 40)
         Me.CloseButton.Size = New System.Drawing.Size(220, 28)
-        Me.CloseButton.Text = TextResources.FeedbackSentMessage
+        Me.CloseButton.Text = "Close"
         '
         'OpenFileDialog
         '
@@ -173,7 +173,7 @@ Partial Class FeedbackForm
         Me.Controls.Add(Me.BottomPanel)
         Me.Icon = ImageResources.AppIcon
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = TextResources.CommunityTicketText
+        Me.Text = "Feedback"
         Me.MainPanel.ResumeLayout(False)
         Me.OptionsPanel.ResumeLayout(False)
         Me.AttachedFilePanel.ResumeLayout(False)
